@@ -1,0 +1,59 @@
+Partial Class MDIForm1
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents Toolbar1 As System.Windows.Forms.ToolStrip
+    Public WithEvents _Toolbar1_Button1 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents _Toolbar1_Button2 As System.Windows.Forms.ToolStripButton
+    Public WithEvents _Toolbar1_Button3 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents _Toolbar1_Button4 As System.Windows.Forms.ToolStripButton
+    Public WithEvents _Toolbar1_Button5 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents _Toolbar1_Button6 As System.Windows.Forms.ToolStripButton
+    Public WithEvents _Toolbar1_Button7 As System.Windows.Forms.ToolStripButton
+    Public WithEvents _Toolbar1_Button8 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents _Toolbar1_Button9 As System.Windows.Forms.ToolStripButton
+    Public WithEvents _Toolbar1_Button10 As System.Windows.Forms.ToolStripButton
+    Public WithEvents _Toolbar1_Button11 As System.Windows.Forms.ToolStripButton
+    Public WithEvents _Toolbar1_Button12 As System.Windows.Forms.ToolStripButton
+    Public WithEvents _Toolbar1_Button13 As System.Windows.Forms.ToolStripButton
+    Public WithEvents _Toolbar1_Button15 As System.Windows.Forms.ToolStripButton
+    Public WithEvents _Toolbar1_Button16 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents _Toolbar1_Button17 As System.Windows.Forms.ToolStripButton
+    Public WithEvents _Toolbar1_Button18 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents _Toolbar1_Button19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents _Toolbar1_Button20 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents _Toolbar1_Button21 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents AyBazındaDolulukOranıToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents YaşGruplarınaGöreMüşterilerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MilliyetlerineGöreMüşterilerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TelGorRapToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuUpdTarif As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PhoneMonitor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents veraktar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tanimsub As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ArcPrvDbBul As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProgUpdat As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AbPhoTrack As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KimYardim As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuRapAna As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MusKimlikBilgileriListesiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents XMLIcerikRaporuOzetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents XMLIcerikRaporuDetayliToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UlkeBazindaKonaklamaRaporuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuGraphAna As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AyBazindaDolulukOraniToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents YasGruplarinaGoreMusterilerToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MilliyetlerineGoreMusterilerToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TelefonGorusmeleriRaporuToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DsSurUzt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MusteriFoliosuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+
+End Class
