@@ -315,12 +315,12 @@ _X_:                        Next Fr0
             Dim fs As System.IO.FileStream
             ' The file name is s_XmlRpDiz & prefix & yyyy.MM.dd.pdf with zero-padded month and
             ' day. s_XmlRpDiz is joined directly, so it must end with a path separator.
-            If Dir(s_XmlRpDiz & GloOtoRapPrfx & Year(RpBasTar) & "." & Right("0" & Month(RpBasTar), 2) & "." & Right("0" & Day(RpBasTar), 2) & ".pdf") <> "" Then Kill(s_XmlRpDiz & GloOtoRapPrfx & Year(RpBasTar) & "." & Right("0" & Month(RpBasTar), 2) & "." & Right("0" & Day(RpBasTar), 2) & ".pdf")
+            If Dir(s_XmlRpDiz & GloOtoRapPrfx & Year(RpBasTar) & "." & Strings.Right("0" & Month(RpBasTar), 2) & "." & Strings.Right("0" & DateAndTime.Day(RpBasTar), 2) & ".pdf") <> "" Then Kill(s_XmlRpDiz & GloOtoRapPrfx & Year(RpBasTar) & "." & Strings.Right("0" & Month(RpBasTar), 2) & "." & Strings.Right("0" & DateAndTime.Day(RpBasTar), 2) & ".pdf")
             ' The culture is captured before Render and restored after, so Render cannot leave the
             ' application culture changed.
             FrmCltr = System.Windows.Forms.Application.CurrentCulture
             bytes = ReportViewer1.LocalReport.Render("PDF", Nothing, mimeType, encoding, extension, streamids, warnings)
-            fs = New System.IO.FileStream(s_XmlRpDiz & GloOtoRapPrfx & Year(RpBasTar) & "." & Right("0" & Month(RpBasTar), 2) & "." & Right("0" & Day(RpBasTar), 2) & ".pdf", System.IO.FileMode.Create)
+            fs = New System.IO.FileStream(s_XmlRpDiz & GloOtoRapPrfx & Year(RpBasTar) & "." & Strings.Right("0" & Month(RpBasTar), 2) & "." & Strings.Right("0" & DateAndTime.Day(RpBasTar), 2) & ".pdf", System.IO.FileMode.Create)
             fs.Write(bytes, 0, bytes.Length)
             fs.Close()
             fs = Nothing

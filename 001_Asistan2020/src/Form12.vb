@@ -14,11 +14,11 @@ Partial Public Class Form12
 			If F12GKaraListId = 0 Then
 				' The count has no KaraListeVip filter, so a number already on either list blocks
 				' saving.
-				F12LCmd12.CommandText = "SELECT" & Chr(Q(W + 18)) & Chr(Q(W + 4)) & Chr(Q(W + 11)) & Chr(Q(W + 4)) & Chr(Q(W + 2)) & Chr(Q(W + 19)) & " COUNT (KaraListeId) FROM karaliste WHERE TcKimlikNo = ?"
+				F12LCmd12.CommandText = Chr(Q(W + 18)) & Chr(Q(W + 4)) & Chr(Q(W + 11)) & Chr(Q(W + 4)) & Chr(Q(W + 2)) & Chr(Q(W + 19)) & " COUNT (KaraListeId) FROM karaliste WHERE TcKimlikNo = ?"
 			Else
 				' When editing, the record itself is excluded, so saving an entry with its own
 				' unchanged number is not counted as a duplicate.
-				F12LCmd12.CommandText = "SELECT" & Chr(Q(W + 18)) & Chr(Q(W + 4)) & Chr(Q(W + 11)) & Chr(Q(W + 4)) & Chr(Q(W + 2)) & Chr(Q(W + 19)) & " COUNT (KaraListeId) FROM karaliste WHERE TcKimlikNo = ? AND KaraListeId <> " & F12GKaraListId
+				F12LCmd12.CommandText = Chr(Q(W + 18)) & Chr(Q(W + 4)) & Chr(Q(W + 11)) & Chr(Q(W + 4)) & Chr(Q(W + 2)) & Chr(Q(W + 19)) & " COUNT (KaraListeId) FROM karaliste WHERE TcKimlikNo = ? AND KaraListeId <> " & F12GKaraListId
 			End If
 			F12LCmd12.Parameters.AddWithValue("@TcKimlikNo", Trim(TxtTcKimNo.Text))
 			F12LTstKaraListeSayisi = Convert.ToInt16(F12LCmd12.ExecuteScalar)
@@ -79,19 +79,19 @@ Partial Public Class Form12
 				If F12LGirSw = 0 Then
 					' F12GKlistVipSw, set in Load, decides which list the new row joins: 0 for the
 					' blacklist, 1 for VIP.
-					F12XCmd.CommandText = "INSERT" & Chr(Q(W + 8)) & Chr(Q(W + 13)) & Chr(Q(W + 18)) & Chr(Q(W + 4)) & Chr(Q(W + 17)) & Chr(Q(W + 19)) & " INTO " & Chr(Q(W + 10)) & Chr(Q(W)) & Chr(Q(W + 17)) & Chr(Q(W)) & Chr(Q(W + 11)) & Chr(Q(W + 8)) & Chr(Q(W + 18)) & Chr(Q(W + 19)) & Chr(Q(W + 4)) & " (KaraListeVip, TcKimlikNo, Adi, Soyadi, Aciklama) VALUES (" & F12GKlistVipSw & ", ?, ?, ?, ?)"
+					F12XCmd.CommandText = Chr(Q(W + 8)) & Chr(Q(W + 13)) & Chr(Q(W + 18)) & Chr(Q(W + 4)) & Chr(Q(W + 17)) & Chr(Q(W + 19)) & " INTO " & Chr(Q(W + 10)) & Chr(Q(W)) & Chr(Q(W + 17)) & Chr(Q(W)) & Chr(Q(W + 11)) & Chr(Q(W + 8)) & Chr(Q(W + 18)) & Chr(Q(W + 19)) & Chr(Q(W + 4)) & " (KaraListeVip, TcKimlikNo, Adi, Soyadi, Aciklama) VALUES (" & F12GKlistVipSw & ", ?, ?, ?, ?)"
 					F12XCmd.Parameters.AddWithValue("@TcKimlikNo", Trim(TxtTcKimNo.Text))
 					F12XCmd.Parameters.AddWithValue("@Adi", Trim(TxtAdi.Text))
 					F12XCmd.Parameters.AddWithValue("@Soyadi", Trim(TxtSoyadi.Text))
 					F12XCmd.Parameters.AddWithValue("@Aciklama", Trim(TxtAciklama.Text))
 				ElseIf F12LGirSw = 1 Then
-					F12XCmd.CommandText = "UPDATE" & Chr(Q(W + 20)) & Chr(Q(W + 15)) & Chr(Q(W + 3)) & Chr(Q(W)) & Chr(Q(W + 19)) & Chr(Q(W + 4)) & " " & Chr(Q(W + 10)) & Chr(Q(W)) & Chr(Q(W + 17)) & Chr(Q(W)) & Chr(Q(W + 11)) & Chr(Q(W + 8)) & Chr(Q(W + 18)) & Chr(Q(W + 19)) & Chr(Q(W + 4)) & " SET TcKimlikNo = ?, Adi = ?, Soyadi = ?, Aciklama = ? WHERE KaraListeId = " & F12GKaraListId
+					F12XCmd.CommandText = Chr(Q(W + 20)) & Chr(Q(W + 15)) & Chr(Q(W + 3)) & Chr(Q(W)) & Chr(Q(W + 19)) & Chr(Q(W + 4)) & " " & Chr(Q(W + 10)) & Chr(Q(W)) & Chr(Q(W + 17)) & Chr(Q(W)) & Chr(Q(W + 11)) & Chr(Q(W + 8)) & Chr(Q(W + 18)) & Chr(Q(W + 19)) & Chr(Q(W + 4)) & " SET TcKimlikNo = ?, Adi = ?, Soyadi = ?, Aciklama = ? WHERE KaraListeId = " & F12GKaraListId
 					F12XCmd.Parameters.AddWithValue("@TcKimlikNo", Trim(TxtTcKimNo.Text))
 					F12XCmd.Parameters.AddWithValue("@Adi", Trim(TxtAdi.Text))
 					F12XCmd.Parameters.AddWithValue("@Soyadi", Trim(TxtSoyadi.Text))
 					F12XCmd.Parameters.AddWithValue("@Aciklama", Trim(TxtAciklama.Text))
 				Else
-					F12XCmd.CommandText = "DELETE" & Chr(Q(W + 3)) & Chr(Q(W + 4)) & Chr(Q(W + 11)) & Chr(Q(W + 4)) & Chr(Q(W + 19)) & Chr(Q(W + 4)) & " FROM " & Chr(Q(W + 10)) & Chr(Q(W)) & Chr(Q(W + 17)) & Chr(Q(W)) & Chr(Q(W + 11)) & Chr(Q(W + 8)) & Chr(Q(W + 18)) & Chr(Q(W + 19)) & Chr(Q(W + 4)) & " WHERE KaraListeId = " & F12GKaraListId
+					F12XCmd.CommandText = Chr(Q(W + 3)) & Chr(Q(W + 4)) & Chr(Q(W + 11)) & Chr(Q(W + 4)) & Chr(Q(W + 19)) & Chr(Q(W + 4)) & " FROM " & Chr(Q(W + 10)) & Chr(Q(W)) & Chr(Q(W + 17)) & Chr(Q(W)) & Chr(Q(W + 11)) & Chr(Q(W + 8)) & Chr(Q(W + 18)) & Chr(Q(W + 19)) & Chr(Q(W + 4)) & " WHERE KaraListeId = " & F12GKaraListId
 				End If
 				F12XCmd.ExecuteNonQuery()
 				F12TrnStr.Commit()
@@ -125,7 +125,7 @@ F12LHata:
 		' Cleared first so a refresh does not duplicate rows.
 		GrdKaraListeVip.Rows.Clear()
 		Using F12X As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & GloAppPath & "\A2020A.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD")
-			Dim F12GCmd As New OleDbCommand("SELECT" & Chr(Q(W + 18)) & Chr(Q(W + 4)) & Chr(Q(W + 11)) & Chr(Q(W + 4)) & Chr(Q(W + 2)) & Chr(Q(W + 19)) & " * FROM karaliste WHERE KaraListeVip = " & F12GKlistVipSw & " ORDER BY Adi ASC, Soyadi ASC", F12X)
+			Dim F12GCmd As New OleDbCommand(Chr(Q(W + 18)) & Chr(Q(W + 4)) & Chr(Q(W + 11)) & Chr(Q(W + 4)) & Chr(Q(W + 2)) & Chr(Q(W + 19)) & " * FROM karaliste WHERE KaraListeVip = " & F12GKlistVipSw & " ORDER BY Adi ASC, Soyadi ASC", F12X)
 			F12X.Open()
 			F12GKayOku = F12GCmd.ExecuteReader
 			Do While F12GKayOku.Read
@@ -172,7 +172,7 @@ F12LHata:
 	End Sub
 
 	Private Sub Form12_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-		If (CShort(Left(Trim(My.Computer.Info.OSVersion), 1)) > 9) Or ((CShort(Left(Trim(My.Computer.Info.OSVersion), 1)) = 9) And (CShort(Mid(Trim(My.Computer.Info.OSVersion), 3, 1)) > 1)) Then
+		If (CShort(Strings.Left(Trim(My.Computer.Info.OSVersion), 1)) > 9) Or ((CShort(Strings.Left(Trim(My.Computer.Info.OSVersion), 1)) = 9) And (CShort(Mid(Trim(My.Computer.Info.OSVersion), 3, 1)) > 1)) Then
 			MsgBox("Unrecognized Operating System")
 			Me.Close()
 		End If

@@ -45,7 +45,7 @@ Partial Friend Class MDIForm1
             MyConn.Open()
             Dim Cmd As System.Data.OleDb.OleDbCommand
             Dim CSqlT As System.Data.OleDb.OleDbTransaction = MyConn.BeginTransaction()
-            Cmd = New System.Data.OleDb.OleDbCommand("DELETE " & Chr(Q(W + 3)) & Chr(Q(W + 4)) & Chr(Q(W + 11)) & Chr(Q(W + 4)) & Chr(Q(W + 19)) & Chr(Q(W + 4)) & " FROM kimlik WHERE GelisTarihi >= ? AND GelisTarihi <= ?", MyConn)
+            Cmd = New System.Data.OleDb.OleDbCommand(Chr(Q(W + 3)) & Chr(Q(W + 4)) & Chr(Q(W + 11)) & Chr(Q(W + 4)) & Chr(Q(W + 19)) & Chr(Q(W + 4)) & " FROM kimlik WHERE GelisTarihi >= ? AND GelisTarihi <= ?", MyConn)
             ' Both bounds are bound as OLE Automation date serial numbers to match GelisTarihi,
             ' and both ends are inclusive.
             Cmd.Parameters.AddWithValue("?", CDbl(RpBasTar.ToOADate))

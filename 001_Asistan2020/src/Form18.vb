@@ -1,0 +1,3 @@
+Friend Class Form18
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Friend Class Form21
+    Inherits System.Windows.Forms.Form
+End Class

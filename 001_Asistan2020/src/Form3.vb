@@ -1,0 +1,3 @@
+Friend Class Form3
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,4 @@
+Partial Friend Module Module1
+    Public Sub F1FKimlikBildir()
+    End Sub
+End Module
