@@ -1,0 +1,162 @@
+Imports System.Collections.Concurrent
+Imports System.Data.OleDb
+Imports System.IO
+Imports System.Reflection
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+
+' The program keeps its state in globals, so the tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' What the tests share: one UI thread for every form, a fresh Data folder, the licence gate,
+''' plain database reads and answers to the program's dialogs and message boxes.
+''' </summary>
+Friend Module TestEnv
+
+    Private ReadOnly Work As New BlockingCollection(Of Action)
+    Private UiThread As Thread
+    Private DialogTimer As System.Windows.Forms.Timer
+    Private ReadOnly Handlers As New List(Of KeyValuePair(Of Type, Action(Of Form)))
+    Private ReadOnly Handled As New HashSet(Of Form)
+
+    ''' <summary>The message boxes shown since the last NewData, as "caption|text".</summary>
+    Public ReadOnly Messages As New List(Of String)
+    ''' <summary>Answers for the next message boxes; when empty, Yes where offered, else OK.</summary>
+    Public ReadOnly MsgAnswers As New Queue(Of MsgBoxResult)
+
+    ''' <summary>Runs body on the UI thread all tests share and rethrows what it threw.</summary>
+    Public Sub Ui(ByVal body As Action)
+        If UiThread Is Nothing Then
+            UiThread = New Thread(Sub()
+                                      DialogTimer = New System.Windows.Forms.Timer With {.Interval = 50}
+                                      AddHandler DialogTimer.Tick, AddressOf AnswerDialogs
+                                      DialogTimer.Start()
+                                      For Each a In Work.GetConsumingEnumerable()
+                                          a()
+                                      Next
+                                  End Sub) With {.IsBackground = True}
+            UiThread.SetApartmentState(ApartmentState.STA)
+            UiThread.Start()
+        End If
+        Dim Failure As ExceptionDispatchInfo = Nothing
+        Dim Done As New ManualResetEventSlim()
+        Work.Add(Sub()
+                     Try
+                         body()
+                     Catch ex As Exception
+                         Failure = ExceptionDispatchInfo.Capture(ex)
+                     Finally
+                         CloseForms()
+                         Done.Set()
+                     End Try
+                 End Sub)
+        If Not Done.Wait(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("UI work did not finish: " & String.Join(" / ", Messages))
+        If Failure IsNot Nothing Then Failure.Throw()
+    End Sub
+
+    ''' <summary>
+    ''' A fresh Data folder holding what 001_Asistan2020/Data ships (the database is made from
+    ''' A2020A.sql on first use); GloAppPath points at it. Also clears the dialog state.
+    ''' </summary>
+    Public Function NewData() As String
+        Dim Dir = Path.Combine(Path.GetTempPath(), "a2020t_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Dir)
+        For Each f In Directory.GetFiles(ShippedData())
+            If Not f.EndsWith(".mdb") Then File.Copy(f, Path.Combine(Dir, Path.GetFileName(f)))
+        Next
+        GloAppPath = Dir
+        Messages.Clear() : MsgAnswers.Clear() : Handlers.Clear() : Handled.Clear()
+        Return Dir
+    End Function
+
+    ''' <summary>001_Asistan2020/Data of this checkout.</summary>
+    Public Function ShippedData() As String
+        Dim d = New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        Do Until Directory.Exists(Path.Combine(d.FullName, "001_Asistan2020", "Data"))
+            d = d.Parent
+        Loop
+        Return Path.Combine(d.FullName, "001_Asistan2020", "Data")
+    End Function
+
+    ''' <summary>
+    ''' Puts the tests behind the licence check: after a form's own TstKey call, the 21 letters
+    ''' the licensed program finds at Q(W) to Q(W + 20).
+    ''' </summary>
+    Public Sub OpenLicenceGate()
+        For k = 0 To 20
+            Q(W + k) = CShort(97 + k)
+        Next
+    End Sub
+
+    ''' <summary>The first column of the first row of sql on the current database, or Nothing.</summary>
+    Public Function Scalar(ByVal sql As String, ParamArray args() As Object) As Object
+        Using Conn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & GloAppPath & "\A2020A.mdb")
+            Conn.Open()
+            Dim Cmd As New OleDbCommand(sql, Conn)
+            For Each a In args
+                Cmd.Parameters.AddWithValue("?", a)
+            Next
+            If sql.TrimStart().StartsWith("SELECT", StringComparison.OrdinalIgnoreCase) Then Return Cmd.ExecuteScalar()
+            Return Cmd.ExecuteNonQuery()
+        End Using
+    End Function
+
+    ''' <summary>The rows of sql on the current database.</summary>
+    Public Function Rows(ByVal sql As String) As DataTable
+        Using Conn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & GloAppPath & "\A2020A.mdb")
+            Dim Table As New DataTable()
+            Dim Adapter As New OleDbDataAdapter()
+            Adapter.SelectCommand = New OleDbCommand(sql, Conn)
+            Adapter.Fill(Table)
+            Return Table
+        End Using
+    End Function
+
+    ''' <summary>Runs handler on the next form of type T that shows (a modal dialog, say).</summary>
+    Public Sub Answer(Of T As Form)(ByVal handler As Action(Of T))
+        Handlers.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) handler(CType(f, T))))
+    End Sub
+
+    ''' <summary>The last message box text shown, or "".</summary>
+    Public Function LastMessage() As String
+        Return If(Messages.Count = 0, "", Messages(Messages.Count - 1))
+    End Function
+
+    Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f In Application.OpenForms.Cast(Of Form)().ToArray()
+            If Not f.Visible OrElse Handled.Contains(f) Then Continue For
+            If f.GetType().Name = "MessageBoxForm" Then
+                Handled.Add(f)
+                Dim Fld = Function(n As String) f.GetType().GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+                Messages.Add(f.Text & "|" & CStr(Fld("msgbox_text")))
+                Dim Buttons = CType(Fld("msgbox_buttons"), MessageBoxButtons)
+                If MsgAnswers.Count > 0 Then
+                    f.DialogResult = CType(MsgAnswers.Dequeue(), DialogResult)
+                ElseIf Buttons = MessageBoxButtons.YesNo Or Buttons = MessageBoxButtons.YesNoCancel Then
+                    f.DialogResult = DialogResult.Yes
+                Else
+                    f.DialogResult = DialogResult.OK
+                End If
+                Continue For
+            End If
+            Dim i = Handlers.FindIndex(Function(h) h.Key.IsInstanceOfType(f))
+            If i >= 0 Then
+                Dim h = Handlers(i).Value
+                Handlers.RemoveAt(i)
+                Handled.Add(f)
+                h(f)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Closes what a test left open, so the next one starts with no window.</summary>
+    Private Sub CloseForms()
+        For Each f In Application.OpenForms.Cast(Of Form)().ToArray()
+            If f.Modal Then Continue For
+            f.Dispose()
+        Next
+        Handled.Clear()
+    End Sub
+
+End Module
