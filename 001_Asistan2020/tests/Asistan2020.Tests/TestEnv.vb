@@ -29,6 +29,10 @@ Friend Module TestEnv
     Public Sub Ui(ByVal body As Action)
         If UiThread Is Nothing Then
             UiThread = New Thread(Sub()
+                                      ' With no entry assembly under the test runner, My.Application.Info would
+                                      ' describe Microsoft.VisualBasic itself: point it at the program.
+                                      Dim App = GetType(MDIForm1).Assembly.GetType("Asistan2020.My.MyProject").GetProperty("Application", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+                                      GetType(ApplicationServices.ApplicationBase).GetField("m_AssemblyInfo", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(App, New ApplicationServices.AssemblyInfo(GetType(MDIForm1).Assembly))
                                       DialogTimer = New System.Windows.Forms.Timer With {.Interval = 50}
                                       AddHandler DialogTimer.Tick, AddressOf AnswerDialogs
                                       DialogTimer.Start()
@@ -68,6 +72,11 @@ Friend Module TestEnv
         GloAppPath = Dir
         Messages.Clear() : MsgAnswers.Clear() : Handlers.Clear() : Handled.Clear()
         Return Dir
+    End Function
+
+    ''' <summary>The program's folder (My.Application.Info.DirectoryPath): the test output.</summary>
+    Public Function ProgramDir() As String
+        Return Path.GetDirectoryName(GetType(MDIForm1).Assembly.Location)
     End Function
 
     ''' <summary>001_Asistan2020/Data of this checkout.</summary>
