@@ -1,5 +1,4 @@
 Imports System.Collections.Concurrent
-Imports System.Data.OleDb
 Imports System.IO
 Imports System.Reflection
 Imports System.Runtime.ExceptionServices
@@ -98,11 +97,22 @@ Friend Module TestEnv
         Next
     End Sub
 
-    ''' <summary>The first column of the first row of sql on the current database, or Nothing.</summary>
+    ''' <summary>
+    ''' The program's own OleDb type (the Jet stand-in compiled into it); the tests see
+    ''' System.Data's too, so they reach the program's by name and call it late bound.
+    ''' </summary>
+    Private Function Jet(ByVal name As String, ParamArray args() As Object) As Object
+        Return Activator.CreateInstance(GetType(MDIForm1).Assembly.GetType("System.Data.OleDb." & name), args)
+    End Function
+
+    ''' <summary>
+    ''' Runs sql on the current database with args as its ? parameters: a SELECT gives the first
+    ''' column of its first row (or Nothing), anything else the number of rows it changed.
+    ''' </summary>
     Public Function Scalar(ByVal sql As String, ParamArray args() As Object) As Object
-        Using Conn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & GloAppPath & "\A2020A.mdb")
-            Conn.Open()
-            Dim Cmd As New OleDbCommand(sql, Conn)
+        Using Conn As IDisposable = Jet("OleDbConnection", "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & GloAppPath & "\A2020A.mdb")
+            CObj(Conn).Open()
+            Dim Cmd = Jet("OleDbCommand", sql, Conn)
             For Each a In args
                 Cmd.Parameters.AddWithValue("?", a)
             Next
@@ -113,10 +123,10 @@ Friend Module TestEnv
 
     ''' <summary>The rows of sql on the current database.</summary>
     Public Function Rows(ByVal sql As String) As DataTable
-        Using Conn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & GloAppPath & "\A2020A.mdb")
+        Using Conn As IDisposable = Jet("OleDbConnection", "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & GloAppPath & "\A2020A.mdb")
             Dim Table As New DataTable()
-            Dim Adapter As New OleDbDataAdapter()
-            Adapter.SelectCommand = New OleDbCommand(sql, Conn)
+            Dim Adapter = Jet("OleDbDataAdapter")
+            Adapter.SelectCommand = Jet("OleDbCommand", sql, Conn)
             Adapter.Fill(Table)
             Return Table
         End Using
