@@ -1,0 +1,113 @@
+Imports System.IO
+Imports System.Net
+Imports Microsoft.Win32
+
+''' <summary>Start-up, login, activation and exit of the main window.</summary>
+Public Class StartupTests
+
+    Private Const Key As String = "HKEY_LOCAL_MACHINE\SOFTWARE\Zalvevex Asistan On Buro"
+
+    <Fact>
+    Public Sub StartUpOnAFreshDataFolderWritesDefaultsLogsInAndAsksForActivation()
+        Ui(Sub()
+               ' The program's own rule: its folder less the last 6 characters, plus \Data.
+               Dim Data = Path.GetDirectoryName(ProgramDir()) & "/Data"
+               If Directory.Exists(Data) Then Directory.Delete(Data, True)
+               Directory.CreateDirectory(Data)
+               File.Copy(ShippedData() & "/A2020A.sql", Data & "/A2020A.sql")
+               Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\Zalvevex Asistan On Buro", False)
+               Messages.Clear()
+               Dim Shown As New List(Of String)
+               Answer(Of Form9)(Sub(f)
+                                    Shown.Add("login")
+                                    f.kullanici.Text = "MASTERUSER" : f.sifre.Text = "MASTERPASS"
+                                    f.kaydet.PerformClick()
+                                End Sub)
+               Answer(Of Form4)(Sub(f)
+                                    Shown.Add("start page")
+                                    f.Close()
+                                End Sub)
+               Answer(Of Form7)(Sub(f)
+                                    Shown.Add("activation " & f.Text)
+                                    f.Close()
+                                End Sub)
+               MDIForm1.Show()
+               Assert.Equal({"login", "start page", "activation Aktivasyon"}, Shown)
+               Assert.Equal("C:\Program Files (x86)\JGNK\KBS\KBS_Lokal.exe", Registry.GetValue(Key, "AKBS Program Dizini", Nothing))
+               Assert.Equal("", Registry.GetValue(Key, "Database Dizini", Nothing))
+               Assert.Equal(Path.GetFullPath(Data), Path.GetFullPath(GloAppPath.Replace("\", "/")))
+               Assert.True(File.Exists(Data & "/A2020A.mdb"))
+               Assert.True(MDIForm1.Visible)
+               Assert.True(MDIForm1.MnuRegist.Visible)
+               Assert.False(MDIForm1.ArcPrvDbBul.Visible)
+               Assert.Empty(Messages)
+               ' Exit closes the main window.
+               MDIForm1._Toolbar1_Button2.PerformClick()
+               Assert.False(MDIForm1.Visible)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LoginRefusesEmptyAndWrongEntriesAndLetsUsersInByTheirRights()
+        Ui(Sub()
+               NewData()
+               Scalar("INSERT INTO personel (kullanicikodu, sifre, supervisor) VALUES ('ayse', '1234', 0)")
+               Scalar("INSERT INTO personel (kullanicikodu, sifre, supervisor) VALUES ('mehmet', '5678', 1)")
+               Dim Login = Function(user As String, pass As String) As Form9
+                               Dim f = New Form9()
+                               f.Show()
+                               f.kullanici.Text = user : f.sifre.Text = pass
+                               f.kaydet.PerformClick()
+                               Return f
+                           End Function
+
+               Dim Wrong = Login("", "")
+               Assert.Equal("Hatalı kullanıcı kodu veya şifre. Lütfen tekrar deneyiniz...", Wrong.mesaj.Text)
+               Assert.True(Wrong.Visible)
+               Wrong.kullanici.Text = "ayse" : Wrong.sifre.Text = "yanlis"
+               Wrong.kaydet.PerformClick()
+               Assert.Equal("Hatalı kullanıcı kodu veya şifre. Lütfen tekrar deneyiniz...", Wrong.mesaj.Text)
+               Assert.True(Wrong.Visible)
+
+               Assert.False(Login("MASTERUSER", "MASTERPASS").Visible)
+               Assert.True(MDIForm1.tanimsub.Enabled)
+               Assert.False(Login("mehmet", "5678").Visible)
+               Assert.True(MDIForm1.tanimsub.Enabled)
+               Dim Restricted = Login("AYSE", "1234")
+               Assert.False(Restricted.Visible)
+               Assert.Equal("İyi çalışmalar...", Restricted.mesaj.Text)
+               For Each Item In {MDIForm1.tanimsub, MDIForm1.ArcPrvDbBul, MDIForm1.ArcPrvDbBulAl, MDIForm1.MnuDbUpdFromXml, MDIForm1.MnuDelDuplicate, MDIForm1.ProgUpdat, MDIForm1.FyTarGun, MDIForm1.FatFormDiz}
+                   Assert.False(Item.Enabled, Item.Name)
+               Next
+               Assert.False(MDIForm1._Toolbar1_Button4.Enabled)
+               Assert.False(MDIForm1._Toolbar1_Button7.Enabled)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ActivationChecksTheMailAddressAndFailsWithNoServer()
+        Dim Proxy = WebRequest.DefaultWebProxy
+        ' The activation server can't be reached from here: a closed port on this machine.
+        WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:9")
+        Try
+            Ui(Sub()
+                   NewData()
+                   RrActSw = 0
+                   Dim f As New Form7()
+                   f.Show()
+                   Assert.Equal("Aktivasyon", f.Text)
+                   f.MustKod_0.Text = "otel@x" : f.MustKod_1.Text = "posta.com" : f.TesKod.Text = "12345"
+                   f.Command1.PerformClick()
+                   Assert.Equal("|Hatalı Mail Adresi", LastMessage())
+                   f.MustKod_0.Text = "otel"
+                   f.Command1.PerformClick()
+                   Assert.Equal("|Internet Bağlantısı Kurulamadı Lütfen Tekrar Deneyin", LastMessage())
+                   Assert.True(MDIForm1.MnuRegist.Visible Or Not MDIForm1.Created)
+                   Assert.Equal("", Scalar("SELECT TesisKodu FROM sabitler"))
+               End Sub)
+        Finally
+            WebRequest.DefaultWebProxy = Proxy
+        End Try
+    End Sub
+
+End Class
