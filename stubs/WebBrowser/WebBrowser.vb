@@ -2,6 +2,8 @@
 ' engine and leaves Document Nothing. This one loads the local .mht/.htm file (its HTML part as
 ' plain text, not quoted-printable), shows the page's text and offers its table cells the way
 ' Form4 reads and rewrites them: Document.DomDocument.All.Tags("TD").Item(i).innerHTML.
+Imports System.Text.RegularExpressions
+
 Namespace Global.System.Windows.Forms
 
     Public Class WebBrowser
@@ -55,8 +57,8 @@ Namespace Global.System.Windows.Forms
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             MyBase.OnPaint(e)
             If documentValue Is Nothing Then Return
-            Dim html As String = Global.System.Text.RegularExpressions.Regex.Replace(documentValue.Html, "<(br|/tr|/p|/h\d)\b[^>]*>", vbLf, Global.System.Text.RegularExpressions.RegexOptions.IgnoreCase)
-            html = Global.System.Text.RegularExpressions.Regex.Replace(html, "<[^>]*>", "")
+            Dim html As String = Regex.Replace(documentValue.Html, "<(br|/tr|/p|/h\d)\b[^>]*>", vbLf, RegexOptions.IgnoreCase)
+            html = Regex.Replace(html, "<[^>]*>", "")
             TextRenderer.DrawText(e.Graphics, Global.System.Net.WebUtility.HtmlDecode(html).Trim(), Font, ClientRectangle, ForeColor, TextFormatFlags.WordBreak)
         End Sub
 
@@ -67,8 +69,8 @@ Namespace Global.System.Windows.Forms
 
             Friend Sub New(owner As WebBrowser, html As String)
                 Dim pos As Integer = 0
-                For Each m As Global.System.Text.RegularExpressions.Match In Global.System.Text.RegularExpressions.Regex.Matches(html, "<td\b[^>]*>(.*?)</td>", Global.System.Text.RegularExpressions.RegexOptions.IgnoreCase Or Global.System.Text.RegularExpressions.RegexOptions.Singleline)
-                    Dim inner As Global.System.Text.RegularExpressions.Group = m.Groups(1)
+                For Each m As Match In Regex.Matches(html, "<td\b[^>]*>(.*?)</td>", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+                    Dim inner As Group = m.Groups(1)
                     cells.Items.Add(New HtmlElement(owner, html.Substring(pos, inner.Index - pos), inner.Value))
                     pos = inner.Index + inner.Length
                 Next
