@@ -73,6 +73,11 @@ Friend Module TestEnv
         Return Dir
     End Function
 
+    ''' <summary>The program's default form instances (Forms.MDIForm1, ...), as its own code reaches them.</summary>
+    Public Function Forms() As Global.Asistan2020.My.MyProject.MyForms
+        Return Global.Asistan2020.My.MyProject.Forms
+    End Function
+
     ''' <summary>The program's folder (My.Application.Info.DirectoryPath): the test output.</summary>
     Public Function ProgramDir() As String
         Return Path.GetDirectoryName(GetType(MDIForm1).Assembly.Location)
