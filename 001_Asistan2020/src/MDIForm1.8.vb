@@ -184,9 +184,8 @@ Partial Friend Class MDIForm1
             System.IO.File.Delete(GloAppPath & "\A2020AComp.mdb")
         End If
         varGUID = New Guid("DE88C160-FF2C-11D1-BB6F-00C04FAE22DA")
-        ' Creates the engine object at run time from its COM class id.
         Dim typ As Type = Type.GetTypeFromCLSID(varGUID)
-        Jet = Activator.CreateInstance(typ)
+        Jet = New JetEngine
         Jet.CompactDatabase("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & GloAppPath & "\A2020A.mdb;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER",
                             "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & GloAppPath & "\A2020AComp.mdb" & ";Locale Identifier=0x0000041f" & _
                             ";Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;Jet OLEDB:Engine Type=5")
