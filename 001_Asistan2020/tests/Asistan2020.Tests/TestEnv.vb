@@ -1,5 +1,4 @@
 Imports System.Collections.Concurrent
-Imports System.Data.OleDb
 Imports System.IO
 Imports System.Reflection
 Imports System.Runtime.ExceptionServices
@@ -29,6 +28,10 @@ Friend Module TestEnv
     Public Sub Ui(ByVal body As Action)
         If UiThread Is Nothing Then
             UiThread = New Thread(Sub()
+                                      ' With no entry assembly under the test runner, My.Application.Info would
+                                      ' describe Microsoft.VisualBasic itself: point it at the program.
+                                      Dim App = GetType(MDIForm1).Assembly.GetType("Asistan2020.My.MyProject").GetProperty("Application", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+                                      GetType(ApplicationServices.ApplicationBase).GetField("m_AssemblyInfo", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(App, New ApplicationServices.AssemblyInfo(GetType(MDIForm1).Assembly))
                                       DialogTimer = New System.Windows.Forms.Timer With {.Interval = 50}
                                       AddHandler DialogTimer.Tick, AddressOf AnswerDialogs
                                       DialogTimer.Start()
@@ -70,6 +73,11 @@ Friend Module TestEnv
         Return Dir
     End Function
 
+    ''' <summary>The program's folder (My.Application.Info.DirectoryPath): the test output.</summary>
+    Public Function ProgramDir() As String
+        Return Path.GetDirectoryName(GetType(MDIForm1).Assembly.Location)
+    End Function
+
     ''' <summary>001_Asistan2020/Data of this checkout.</summary>
     Public Function ShippedData() As String
         Dim d = New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
@@ -89,11 +97,22 @@ Friend Module TestEnv
         Next
     End Sub
 
-    ''' <summary>The first column of the first row of sql on the current database, or Nothing.</summary>
+    ''' <summary>
+    ''' The program's own OleDb type (the Jet stand-in compiled into it); the tests see
+    ''' System.Data's too, so they reach the program's by name and call it late bound.
+    ''' </summary>
+    Private Function Jet(ByVal name As String, ParamArray args() As Object) As Object
+        Return Activator.CreateInstance(GetType(MDIForm1).Assembly.GetType("System.Data.OleDb." & name), args)
+    End Function
+
+    ''' <summary>
+    ''' Runs sql on the current database with args as its ? parameters: a SELECT gives the first
+    ''' column of its first row (or Nothing), anything else the number of rows it changed.
+    ''' </summary>
     Public Function Scalar(ByVal sql As String, ParamArray args() As Object) As Object
-        Using Conn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & GloAppPath & "\A2020A.mdb")
-            Conn.Open()
-            Dim Cmd As New OleDbCommand(sql, Conn)
+        Using Conn As IDisposable = Jet("OleDbConnection", "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & GloAppPath & "\A2020A.mdb")
+            CObj(Conn).Open()
+            Dim Cmd = Jet("OleDbCommand", sql, Conn)
             For Each a In args
                 Cmd.Parameters.AddWithValue("?", a)
             Next
@@ -104,10 +123,10 @@ Friend Module TestEnv
 
     ''' <summary>The rows of sql on the current database.</summary>
     Public Function Rows(ByVal sql As String) As DataTable
-        Using Conn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & GloAppPath & "\A2020A.mdb")
+        Using Conn As IDisposable = Jet("OleDbConnection", "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & GloAppPath & "\A2020A.mdb")
             Dim Table As New DataTable()
-            Dim Adapter As New OleDbDataAdapter()
-            Adapter.SelectCommand = New OleDbCommand(sql, Conn)
+            Dim Adapter = Jet("OleDbDataAdapter")
+            Adapter.SelectCommand = Jet("OleDbCommand", sql, Conn)
             Adapter.Fill(Table)
             Return Table
         End Using
