@@ -137,7 +137,7 @@ Partial Friend Class MDIForm1
             Cursor.Current = Cursors.Default
         End If
         AkbsProg = New System.Diagnostics.Process()
-        AkbsProg.StartInfo.FileName = My.Application.Info.DirectoryPath & "\Runakbs.exe"
+        AkbsProg.StartInfo.FileName = My.Application.Info.DirectoryPath & "\RunAkbs.exe"
         AkbsProg.StartInfo.WorkingDirectory = My.Application.Info.DirectoryPath
         ' Each argument is quoted so paths containing spaces stay one argument.
         AkbsProg.StartInfo.Arguments = Chr(34) & s_AkbsProgPass & Chr(34) & " " & Chr(34) & s_AkbsProgDir & Chr(34) & " " & Chr(34) & F1LXmlDataPath & Chr(34)
