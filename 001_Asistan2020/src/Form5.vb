@@ -81,7 +81,7 @@ Partial Friend Class Form5
             E11Rd = SqlVeriOkumaKomut.ExecuteReader
 
             While E11Rd.Read()
-                ShrListGrd.Rows.Add(E11Rd.Item("bayrak"),
+                ShrListGrd.Rows.Add(If(TypeOf E11Rd.Item("bayrak") Is Byte(), New ImageConverter().ConvertFrom(E11Rd.Item("bayrak")), Nothing),
                E11Rd.Item("sehir"),
                     CStr(TimeValue(TimeSerial((Hour(TimeOfDay) + (24 + E11Rd.Item("saatfarki"))), (Minute(TimeOfDay) + E11Rd.Item("dakikafarki")), Second(TimeOfDay)))),
                     E11Rd.Item("saatfarki"),
