@@ -536,6 +536,7 @@ Partial Class Form23
 
     Private Sub F23FEkrTmzl()
         F23GFatSr = 0
+        F23GTmpSw = 999
         Array.Clear(F23GFatDizi, 0, F23GFatDizi.Length)
         TxtMusKod.Text = ""
         unvan.Text = ""
@@ -649,7 +650,7 @@ Partial Class Form23
     Private Sub GrdFatList_CellMouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles GrdFatList.CellMouseUp
         ' Loads the clicked row into the entry fields and marks it as the row to replace or
         ' remove.
-        If e.RowIndex > -1 AndAlso e.RowIndex < F23GFatSr + 1 Then
+        If e.RowIndex > -1 AndAlso e.RowIndex < F23GFatSr Then
             F23GTmpSw = e.RowIndex
             kalem.Text = GrdFatList(0, e.RowIndex).Value
             adet.Text = GrdFatList(1, e.RowIndex).Value
