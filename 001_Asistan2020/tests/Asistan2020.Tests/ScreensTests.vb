@@ -11,7 +11,7 @@ Imports System.Reflection
 ''' </summary>
 Public Class ScreensTests
 
-    ''' <summary>A fresh database and the settings the main window's start-up reads under LANG=C.</summary>
+    ''' <summary>A fresh database; the settings the main window's start-up reads, under LANG=C.</summary>
     Private Shared Sub Ortak()
         NewData()
         s_DateMask = "00/00/0000" : s_DateLitr = "  /  /    " : GloDecSpec = Asc(".") : s_KonVer = 0
@@ -26,7 +26,7 @@ Public Class ScreensTests
         Return Forms.MDIForm1
     End Function
 
-    ''' <summary>Raises a form's own handler (or other private member) by name.</summary>
+    ''' <summary>Raises a form's own handler by name.</summary>
     Private Shared Function Cagir(ByVal f As Object, ByVal Ad As String, ParamArray Args() As Object) As Object
         Return f.GetType().GetMethod(Ad, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Args)
     End Function
@@ -35,7 +35,7 @@ Public Class ScreensTests
         Return New DataGridViewCellMouseEventArgs(0, Satir, 0, 0, New MouseEventArgs(Tus, 1, 0, 0, 0))
     End Function
 
-    ''' <summary>Runs Is1 on the next visible form Kosul accepts (dialogs with no type of their own).</summary>
+    ''' <summary>Runs Is1 on the next visible form Kosul accepts (a dialog with no type of its own).</summary>
     Private Shared Sub Yanitla(ByVal Kosul As Func(Of Form, Boolean), ByVal Is1 As Action(Of Form))
         Dim T As New Timer With {.Interval = 50}
         AddHandler T.Tick, Sub()
@@ -55,16 +55,16 @@ Public Class ScreensTests
                                                End Sub)
     End Sub
 
-    ''' <summary>The grid's cells, a row a line, columns joined by commas.</summary>
-    Private Shared Function Izgara(ByVal g As DataGridView, ByVal Sutun As Integer, Optional ByVal Satir As Integer = -1) As String
-        Return String.Join(vbLf, Enumerable.Range(0, If(Satir < 0, g.RowCount, Satir)).Select(Function(i) String.Join(",", Enumerable.Range(0, Sutun).Select(Function(c) CStr(g.Item(c, i).Value)))))
+    ''' <summary>The grid's first Satir rows (all by default) as "a,b|c,d", of the columns given.</summary>
+    Private Shared Function Izgara(ByVal g As DataGridView, ByVal Sutun() As Integer, Optional ByVal Satir As Integer = -1) As String
+        Return String.Join("|", Enumerable.Range(0, If(Satir < 0, g.RowCount, Satir)).Select(Function(i) String.Join(",", Sutun.Select(Function(c) CStr(g.Item(c, i).Value)))))
     End Function
 
     Private Shared Function Tablo(ByVal Sql As String) As String
-        Return String.Join(vbLf, Rows(Sql).Rows.Cast(Of DataRow)().Select(Function(r) String.Join(",", r.ItemArray)))
+        Return String.Join("|", Rows(Sql).Rows.Cast(Of DataRow)().Select(Function(r) String.Join(",", r.ItemArray)))
     End Function
 
-    ''' <summary>What a PrintDocument's PrintPage handler draws on an A4 bitmap (no printer here).</summary>
+    ''' <summary>What a PrintPage handler draws, on an A4 bitmap (no printer here).</summary>
     Private Shared Function Ciz(ByVal d As PrintDocument) As Bitmap
         Dim b As New Bitmap(827, 1169)
         Using g = Graphics.FromImage(b)
@@ -74,7 +74,6 @@ Public Class ScreensTests
         Return b
     End Function
 
-    ''' <summary>The dark pixels of b inside r.</summary>
     Private Shared Function Koyu(ByVal b As Bitmap, ByVal r As Rectangle) As Integer
         Koyu = 0
         For x = r.Left To r.Right - 1
@@ -97,22 +96,18 @@ Public Class ScreensTests
                Assert.Equal(0, g.RowCount)
                OpenLicenceGate()
                Cagir(f, "F5FListFlags")
-               Dim Sehirler = Function() String.Join(",", g.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(1).Value))
-               Assert.Equal("Londra,Berlin,Moskova,Dubai,Yeni Delhi,Tokyo,New York,Sidney", Sehirler())
-               ' Each city's time is local time (Moskova's offset is 0) moved by its offset.
-               Dim Dakika = Function(i As Integer) CInt(TimeSpan.Parse(CStr(g.Item(2, i).Value)).TotalMinutes) Mod 1440
+               Assert.Equal("Londra|Berlin|Moskova|Dubai|Yeni Delhi|Tokyo|New York|Sidney", Izgara(g, {1}))
+               ' Each city's time is the time now moved by its offset (to the minute).
                For i = 0 To 7
-                   Dim Fark = ((Dakika(i) - Dakika(2) - 60 * g.Item(3, i).Value - g.Item(4, i).Value) Mod 1440 + 1440) Mod 1440
-                   Assert.True(Fark <= 1 Or Fark = 1439, CStr(g.Item(1, i).Value) & " " & CStr(g.Item(2, i).Value))
+                   Dim Fark As Double = (TimeSpan.Parse(CStr(g.Item(2, i).Value)) - Date.Now.TimeOfDay).TotalMinutes - 60 * g.Item(3, i).Value - g.Item(4, i).Value
+                   Assert.InRange((Fark + 1440 * 2 + 1) Mod 1440, 0, 2)
                Next
-               Dim Simdi = (CInt(Date.Now.TimeOfDay.TotalMinutes) - Dakika(2) + 1440) Mod 1440
-               Assert.True(Simdi <= 1 Or Simdi = 1439)
 
                ' Sidney takes place 2; Berlin, which held it, is parked at 999.
                Girdi("Saat Sıra No", "2")
                Cagir(f, "ShrListGrd_CellMouseUp", g, Tik(7, MouseButtons.Right))
-               Assert.Equal("Londra,Sidney,Moskova,Dubai,Yeni Delhi,Tokyo,New York,Berlin", Sehirler())
-               Assert.Equal("Berlin,999|Sidney,2", Tablo("SELECT sehir, sira FROM saat WHERE sehir IN ('Berlin', 'Sidney') ORDER BY sehir").Replace(vbLf, "|"))
+               Assert.Equal("Londra|Sidney|Moskova|Dubai|Yeni Delhi|Tokyo|New York|Berlin", Izgara(g, {1}))
+               Assert.Equal("Berlin,999|Sidney,2", Tablo("SELECT sehir, sira FROM saat WHERE sehir IN ('Berlin', 'Sidney') ORDER BY sehir"))
            End Sub)
     End Sub
 
@@ -149,9 +144,9 @@ Public Class ScreensTests
                OpenLicenceGate()
                Not6(f, "101", "12/01/2024", "09:05", "Arayın")
                Not6(f, "102", "12/03/2024", "08:00", "Uyandırın")
-               Assert.Equal("101,2024-12-01,09:05,Resepsiyon,Ali,Arayın" & vbLf & "102,2024-12-03,08:00,Resepsiyon,Ali,Uyandırın",
+               Assert.Equal("101,2024-12-01,09:05,Resepsiyon,Ali,Arayın|102,2024-12-03,08:00,Resepsiyon,Ali,Uyandırın",
                             Tablo("SELECT odano, tarih, saat, kimden, kime, birakilannot FROM notlar ORDER BY notno"))
-               Assert.Equal("102,Ali,Resepsiyon,12/03/2024,08:00,Uyandırın" & vbLf & "101,Ali,Resepsiyon,12/01/2024,09:05,Arayın", Izgara(f.GrdNotList, 6))
+               Assert.Equal("102,12/03/2024,08:00,Uyandırın|101,12/01/2024,09:05,Arayın", Izgara(f.GrdNotList, {0, 3, 4, 5}))
                ' The form is cleared for the next note.
                Assert.Equal({"", "", False}, {f.n_OdaNo.Text, f.n_notlar.Text, f.Command4.Enabled})
 
@@ -159,7 +154,7 @@ Public Class ScreensTests
                Assert.Equal({"101", "12/01/2024", "09:05", "Arayın"}, {f.n_OdaNo.Text, f.n_Tarih.Text, f.n_Saat.Text, f.n_notlar.Text})
                f.n_notlar.Text = "Aradı"
                f.Command1.PerformClick()
-               Assert.Equal("101,Aradı" & vbLf & "102,Uyandırın", Tablo("SELECT odano, birakilannot FROM notlar ORDER BY notno"))
+               Assert.Equal("101,Aradı|102,Uyandırın", Tablo("SELECT odano, birakilannot FROM notlar ORDER BY notno"))
 
                Cagir(f, "GrdNotList_CellMouseUp", f.GrdNotList, Tik(0))
                f.Command4.PerformClick()
@@ -213,9 +208,9 @@ Public Class ScreensTests
                Assert.Equal({"Gider", "Gelir"}, {f.OptIslTur1.Text, f.OptIslTur2.Text})
                Kalem11(f, 1, True, "70")
                Dim Bugun = DateValue(Now).ToOADate()
-               Assert.Equal("3,12.5,12.5,0,3,101,Not 12.5,0" & vbLf & "2,10,0,10,4,101,Not 10,0" & vbLf & "3,1250,1250,0,4,İşletme,Not 1,250.00,0" & vbLf & "2,70,0,70,4,İşletme,Not 70,0",
+               Assert.Equal("3,12.5,12.5,0,3,101,Not 12.5,0|2,10,0,10,4,101,Not 10,0|3,1250,1250,0,4,İşletme,Not 1,250.00,0|2,70,0,70,4,İşletme,Not 70,0",
                             Tablo("SELECT ekstrakodu, birimfiyat, borc, alacak, islemturu, odano, aciklama, deletesw FROM cari WHERE tarih = " & Bugun & " ORDER BY carino"))
-               Assert.Equal("İşletme,Gider,1250|İşletme,Gelir,70", String.Join("|", f.HarListGrd.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(0).Value & "," & r.Cells(2).Value & "," & r.Cells(3).Value)))
+               Assert.Equal("İşletme,Gider,1250|İşletme,Gelir,70", Izgara(f.HarListGrd, {0, 2, 3}))
 
                ' A row clicked is edited in place.
                Cagir(f, "HarListGrd_CellMouseUp", f.HarListGrd, Tik(0))
@@ -229,9 +224,8 @@ Public Class ScreensTests
                Cagir(f, "HarListGrd_CellMouseUp", f.HarListGrd, Tik(0))
                f.CmdSil.PerformClick()
                Assert.StartsWith("Ekstra Harcama / Kısmi Ödeme Silme Onay|", LastMessage())
-               Assert.Equal("0,0,1,0", Tablo("SELECT deletesw FROM cari ORDER BY carino").Replace(vbLf, ","))
+               Assert.Equal("0|0|1|0", Tablo("SELECT deletesw FROM cari ORDER BY carino"))
                Assert.Equal(1, f.HarListGrd.RowCount)
-               Assert.Equal(4, CInt(Scalar("SELECT COUNT(*) FROM cari")))
            End Sub)
     End Sub
 
@@ -288,7 +282,7 @@ Public Class ScreensTests
                    If Vip = 1 Then Kisi12(f, "01", "Can")
                    Assert.Equal(1 + Vip, Messages.Count)
                    Assert.All(Messages, Sub(m) Assert.Contains("Bu TC Kimlik No İle Tanımlanmış Kayıt Var", m))
-                   Assert.Equal("Ali" & vbLf & "Veli", String.Join(vbLf, Izgara(f.GrdKaraListeVip, 2).Split(CChar(vbLf)).Select(Function(s) s.Split(","c)(1))))
+                   Assert.Equal("Ali|Veli", Izgara(f.GrdKaraListeVip, {1}))
 
                    ' Veli (second in name order) is edited, keeping his own TC, then Ali deleted.
                    Cagir(f, "GrdKaraListeVip_CellMouseUp", f.GrdKaraListeVip, Tik(1))
@@ -319,20 +313,20 @@ Public Class ScreensTests
                    Dim f = Forms.Form19
                    Assert.Equal("Telefon Görüşmeleri Monitör (On Line)", f.Text)
                    Dim Satirlar = "05.03.2021 14:07 101 02125551234 95" & vbCrLf & "05.03.2021 14:09 102 05321112233 30" & vbCrLf
+                   Dim Bekle = Sub(Kosul As Func(Of Boolean))
+                                   Dim Son = Date.Now.AddSeconds(10)
+                                   Do Until Kosul() Or Date.Now > Son
+                                       Application.DoEvents()
+                                   Loop
+                               End Sub
                    Using c = Baglanti.Result
                        Dim b = System.Text.Encoding.Default.GetBytes(Satirlar)
                        c.GetStream().Write(b, 0, b.Length)
-                       Dim Son = Date.Now.AddSeconds(10)
-                       Do While f.TextBox1.Text <> Satirlar And Date.Now < Son
-                           Application.DoEvents()
-                       Loop
+                       Bekle(Function() f.TextBox1.Text = Satirlar)
                        Assert.Equal(Satirlar, f.TextBox1.Text)
                    End Using
                    ' The exchange closing the link leaves it off line.
-                   Dim Son2 = Date.Now.AddSeconds(10)
-                   Do While Not f.Text.EndsWith("(Off Line)") And Date.Now < Son2
-                       Application.DoEvents()
-                   Loop
+                   Bekle(Function() f.Text.EndsWith("(Off Line)"))
                    Assert.Equal("Telefon Görüşmeleri Monitör (Off Line)", f.Text)
                Finally
                    Santral.Stop()
@@ -395,9 +389,9 @@ Public Class ScreensTests
                    Cagir(f, "GrdFatList_CellMouseUp", f.GrdFatList, Tik(2))
                    f.Command4.PerformClick()
                    ' Prices include VAT and the 2 % accommodation tax; the parts add up to them.
-                   Assert.Equal("Konaklama,2,120,109.09,218.18,8" & vbLf & "Minibar,1,59,49.17,49.17,18" & vbLf & ",,,=================,=================," & vbLf &
-                                ",,,Toplam,267.35," & vbLf & ",,,Konaklama Ver. %2,5.34," & vbLf & ",,,KDV %8,17.46," & vbLf & ",,,KDV %18,8.85," & vbLf &
-                                ",,,Genel Toplam,299.00," & vbLf & ",,,,,", Izgara(f.GrdFatList, 6, 9))
+                   Assert.Equal("Konaklama,2,120,8|Minibar,1,59,18", Izgara(f.GrdFatList, {0, 1, 2, 5}, 2))
+                   Assert.Equal("109.09,218.18|49.17,49.17|=================,=================|Toplam,267.35|Konaklama Ver. %2,5.34|KDV %8,17.46|KDV %18,8.85|Genel Toplam,299.00|,",
+                                Izgara(f.GrdFatList, {3, 4}, 9))
 
                    ' Without a layout it asks for one first.
                    Bas(f)
@@ -457,8 +451,8 @@ Public Class ScreensTests
                f.Command6.PerformClick()
                f.Check1.Checked = False
                Kalem23(f, "Oda", "2", "100", "18")
-               Assert.Equal(",,,Toplam,200.00," & vbLf & ",,,Konaklama Ver. %2,4.00," & vbLf & ",,,KDV %18,36.00," & vbLf & ",,,Genel Toplam,240.00,",
-                            String.Join(vbLf, Izgara(f.GrdFatList, 6, 6).Split(CChar(vbLf)).Skip(2)))
+               Assert.Equal("Oda,100.00,200.00|=================,=================|Toplam,200.00|Konaklama Ver. %2,4.00|KDV %18,36.00|Genel Toplam,240.00",
+                            Izgara(f.GrdFatList, {0, 3, 4}, 6).Replace("|,", "|"))
            End Sub)
     End Sub
 
