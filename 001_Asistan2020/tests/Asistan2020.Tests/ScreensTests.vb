@@ -11,15 +11,26 @@ Imports System.Reflection
 ''' </summary>
 Public Class ScreensTests
 
-    ''' <summary>A fresh database; the settings the main window's start-up reads, under LANG=C.</summary>
-    Private Shared Sub Ortak()
-        NewData()
-        s_DateMask = "00/00/0000" : s_DateLitr = "  /  /    " : GloDecSpec = Asc(".") : s_KonVer = 0
+    ''' <summary>
+    ''' Runs Body on the UI thread on a fresh database, with the settings the main window's start-up
+    ''' reads under LANG=C; they are put back to their defaults afterwards.
+    ''' </summary>
+    Private Shared Sub Ekran(ByVal Body As Action)
+        Ui(Sub()
+               NewData()
+               s_DateMask = "00/00/0000" : s_DateLitr = "  /  /    " : GloDecSpec = Asc(".") : RrActSw = 0
+               Try
+                   Body()
+               Finally
+                   s_DateMask = "" : s_DateLitr = "" : GloDecSpec = 0 : s_KonVer = 0
+               End Try
+           End Sub)
     End Sub
 
-    ''' <summary>The main window without its start-up (database, settings, login), so MDI children show.</summary>
+    ''' <summary>A new main window without its start-up (database, settings, login), so MDI children show.</summary>
     Private Shared Function Ana() As MDIForm1
         If Not Forms.MDIForm1.Visible Then
+            Forms.MDIForm1.Dispose()
             GetType(Form).GetEvent("Load").RemoveEventHandler(Forms.MDIForm1, [Delegate].CreateDelegate(GetType(EventHandler), Forms.MDIForm1, "MDIForm1_Load"))
             Forms.MDIForm1.Show()
         End If
@@ -87,8 +98,7 @@ Public Class ScreensTests
 
     <Fact>
     Public Sub Form5_ShowsTheCitiesTimesInTheirPlacesAndMovesOne()
-        Ui(Sub()
-               Ortak()
+        Ekran(Sub()
                Ana().MnuYerSaat.PerformClick()
                Dim f = Forms.Form5
                Dim g = f.ShrListGrd
@@ -113,8 +123,7 @@ Public Class ScreensTests
 
     <Fact>
     Public Sub Form5_TakesOnlyAPlaceNumberBelow999()
-        Ui(Sub()
-               Ortak()
+        Ekran(Sub()
                Ana().MnuYerSaat.PerformClick()
                OpenLicenceGate()
                Cagir(Forms.Form5, "F5FListFlags")
@@ -137,8 +146,7 @@ Public Class ScreensTests
 
     <Fact>
     Public Sub Form6_AddsEditsAndDeletesNotesNewestFirst()
-        Ui(Sub()
-               Ortak()
+        Ekran(Sub()
                Ana().MnuNotlar.PerformClick()
                Dim f = Forms.Form6
                OpenLicenceGate()
@@ -165,8 +173,7 @@ Public Class ScreensTests
 
     <Fact>
     Public Sub Form6_SavingNeedsANoteAndAWholeDate()
-        Ui(Sub()
-               Ortak()
+        Ekran(Sub()
                Ana().MnuNotlar.PerformClick()
                Dim f = Forms.Form6
                OpenLicenceGate()
@@ -188,7 +195,6 @@ Public Class ScreensTests
     End Sub
 
     Private Shared Function Form11Ac() As Form11
-        Ortak()
         Scalar("INSERT INTO kimlik (OdaNo, CheckOutSw, Rezervasyon) VALUES ('101', 0, 0), ('102', 1, 0), ('103', 0, 1)")
         ' Form11 makes no check of its own: it runs behind the main window's.
         OpenLicenceGate()
@@ -198,7 +204,7 @@ Public Class ScreensTests
 
     <Fact>
     Public Sub Form11_ChargesAndPaymentsForARoomAndTheBusinessEditedAndDeleted()
-        Ui(Sub()
+        Ekran(Sub()
                Dim f = Form11Ac()
                ' The staying rooms follow the blank entry (all rooms) and the business.
                Assert.Equal({"", "İşletme", "101"}, f.CmbOdaNo.Items.Cast(Of String)().ToArray())
@@ -231,7 +237,7 @@ Public Class ScreensTests
 
     <Fact>
     Public Sub Form11_AmountBoxTakesDigitsAndOneDecimalPointAndSavingNeedsARoomAndAnAmount()
-        Ui(Sub()
+        Ekran(Sub()
                Dim f = Form11Ac()
                Dim Tus = Function(c As Char) As Boolean
                              Dim e As New KeyPressEventArgs(c)
@@ -265,8 +271,7 @@ Public Class ScreensTests
 
     <Fact>
     Public Sub Form12_BothListsAddEditAndDeleteAndRefuseATcAlreadyListed()
-        Ui(Sub()
-               Ortak()
+        Ekran(Sub()
                For Each Vip In {0, 1}
                    If Vip = 0 Then Ana().MnuKaraListe.PerformClick() Else Ana().MnuVip.PerformClick()
                    Dim f = Forms.Form12
@@ -301,8 +306,7 @@ Public Class ScreensTests
 
     <Fact>
     Public Sub Form19_ShowsTheExchangesCallLinesOnLineAndIsOffLineWithoutIt()
-        Ui(Sub()
-               Ortak()
+        Ekran(Sub()
                Ana().PhoneMonitor.PerformClick()
                Assert.Equal("Telefon Görüşmeleri Monitör (Off Line)", Forms.Form19.Text)
                Dim Santral As New TcpListener(IPAddress.Loopback, 1962)
@@ -348,7 +352,6 @@ Public Class ScreensTests
     End Sub
 
     Private Shared Function Form23Ac() As Form23
-        Ortak()
         s_KonVer = 2
         Ana().MnuFatBas.PerformClick()
         OpenLicenceGate()
@@ -379,7 +382,7 @@ Public Class ScreensTests
 
     <Fact>
     Public Sub Form23_ItemsTaxesTotalsInWordsCustomerAndPrintingByTheLayout()
-        Ui(Sub()
+        Ekran(Sub()
                File.Delete(Sablon)
                Try
                    Dim f = Form23Ac()
@@ -434,7 +437,7 @@ Public Class ScreensTests
 
     <Fact>
     Public Sub Form23_AtMostTenItemsAndThreeRatesOnlyItemRowsSelectableTaxesAddedWhenPricesExcludeThem()
-        Ui(Sub()
+        Ekran(Sub()
                Dim f = Form23Ac()
                For i = 1 To 11
                    Kalem23(f, "K" & i, "1", "100", CStr(8 * (i Mod 3 + 1)))
@@ -460,8 +463,7 @@ Public Class ScreensTests
     Public Sub FatForm_MovesAndHidesFieldsSavesTheLayoutAndShowsItAgainAndDefaults()
         Dim Yer As New List(Of String)
         Dim Dolu As Integer
-        Ui(Sub()
-               Ortak()
+        Ekran(Sub()
                File.Delete(Sablon)
                Try
                    Dim L = Function(x As Label) x.Left & "," & x.Top & "," & x.Visible
