@@ -6,20 +6,6 @@ Public Class KimlikTests
 
     Private Shared ReadOnly Gun As Date = New Date(2024, 5, 10)
 
-    ''' <summary>The program's default form instances (My.Forms).</summary>
-    Private Shared ReadOnly Property Fr As Asistan2020.My.MyProject.MyForms
-        Get
-            Return Asistan2020.My.MyProject.Forms
-        End Get
-    End Property
-
-    ''' <summary>The main window shown without its start-up (database, settings, login), so MDI children open.</summary>
-    Private Shared Sub Ana()
-        If Fr.MDIForm1.Visible Then Return
-        GetType(Form).GetEvent("Load").RemoveEventHandler(Fr.MDIForm1, [Delegate].CreateDelegate(GetType(EventHandler), Fr.MDIForm1, "MDIForm1_Load"))
-        Fr.MDIForm1.Show()
-    End Sub
-
     Private Shared Sub Misafir(ByVal Adi As String, ByVal Gelis As Date, ByVal Gidis As Date, Optional ByVal Rez As Short = 0)
         Scalar("INSERT INTO kimlik (TCKimlikNo, MusAdi, Soyadi, OdaNo, GelisTarihi, AyrilisTarihi, DogumTarihi, Rezervasyon, Uyrugu) VALUES (?, ?, 'Kaya', '101', ?, ?, ?, ?, 'TC')",
                Adi.Length & "0000000000", Adi, Gelis, Gidis, Date.FromOADate(401769), Rez)
@@ -34,35 +20,35 @@ Public Class KimlikTests
         Ui(Sub()
                NewData()
                Scalar("INSERT INTO oda (odano) VALUES ('101')")
-               Ana()
-               Fr.Form18.Show()
+               ShowMain()
+               Forms.Form18.Show()
                OpenLicenceGate()
-               Fr.Form18.k_KimlikNo.Text = "12345678901"
-               Fr.Form18.k_Adi.Text = "Ali"
-               Fr.Form18.k_Soyadi.Text = "Kaya"
-               Fr.Form18.k_OdaNo.SelectedItem = "101"
-               Fr.Form18.k_OdaUcreti.Text = "150.5"
-               Fr.Form18.BtnKay.PerformClick()
+               Forms.Form18.k_KimlikNo.Text = "12345678901"
+               Forms.Form18.k_Adi.Text = "Ali"
+               Forms.Form18.k_Soyadi.Text = "Kaya"
+               Forms.Form18.k_OdaNo.SelectedItem = "101"
+               Forms.Form18.k_OdaUcreti.Text = "150.5"
+               Forms.Form18.BtnKay.PerformClick()
                Dim Id = CInt(Scalar("SELECT KimRecNo FROM kimlik WHERE TCKimlikNo = '12345678901' AND Uyrugu = 'TC' AND OdaUcreti = 150.5"))
-               Assert.Equal(1, Fr.Form18.GrdMisafir.RowCount)
+               Assert.Equal(1, Forms.Form18.GrdMisafir.RowCount)
 
                GloKimRecNo = Id
-               Fr.Form18.Dispose()
-               Fr.Form18.Show()
+               Forms.Form18.Dispose()
+               Forms.Form18.Show()
                Assert.Equal(0, GloKimRecNo)
-               Assert.Equal("Kaya", Fr.Form18.k_Soyadi.Text)
-               Assert.Equal("101", Fr.Form18.k_OdaNo.Text)
+               Assert.Equal("Kaya", Forms.Form18.k_Soyadi.Text)
+               Assert.Equal("101", Forms.Form18.k_OdaNo.Text)
                OpenLicenceGate()
-               Fr.Form18.k_Soyadi.Text = "Kara"
-               Fr.Form18.BtnKay.PerformClick()
+               Forms.Form18.k_Soyadi.Text = "Kara"
+               Forms.Form18.BtnKay.PerformClick()
                Assert.Equal("Kara", Scalar("SELECT Soyadi FROM kimlik WHERE KimRecNo = ?", Id))
                Assert.Equal(1, Sayi("kimlik"))
 
                GloKimRecNo = Id
-               Fr.Form18.Dispose()
-               Fr.Form18.Show()
+               Forms.Form18.Dispose()
+               Forms.Form18.Show()
                OpenLicenceGate()
-               Fr.Form18.BtnSil.PerformClick()
+               Forms.Form18.BtnSil.PerformClick()
                Assert.Equal(0, Sayi("kimlik"))
            End Sub)
     End Sub
@@ -73,16 +59,16 @@ Public Class KimlikTests
                NewData()
                Scalar("INSERT INTO oda (odano) VALUES ('101')")
                Scalar("INSERT INTO karaliste (KaraListeVip, TcKimlikNo, Adi, Soyadi, Aciklama) VALUES (0, '11111111111', 'Ali', 'Kaya', '')")
-               Ana()
-               Fr.Form18.Show()
+               ShowMain()
+               Forms.Form18.Show()
                OpenLicenceGate()
-               Fr.Form18.k_KimlikNo.Text = "11111111111"
-               Fr.Form18.k_Adi.Text = "Ali"
-               Fr.Form18.k_Soyadi.Text = "Kaya"
-               Fr.Form18.k_OdaNo.SelectedItem = "101"
+               Forms.Form18.k_KimlikNo.Text = "11111111111"
+               Forms.Form18.k_Adi.Text = "Ali"
+               Forms.Form18.k_Soyadi.Text = "Kaya"
+               Forms.Form18.k_OdaNo.SelectedItem = "101"
                Try
                    s_ChckFields = 1
-                   Fr.Form18.BtnKay.PerformClick()
+                   Forms.Form18.BtnKay.PerformClick()
                Finally
                    s_ChckFields = 0
                End Try
@@ -90,13 +76,13 @@ Public Class KimlikTests
                Assert.Contains("Baba", LastMessage())
                Assert.Equal(0, Sayi("kimlik"))
 
-               Fr.Form18.BtnKaraListe.PerformClick()
-               Assert.Equal("11111111111", Fr.Form12.TxtTcKimNo.Text)
-               Assert.Equal("Kaya", Fr.Form12.TxtSoyadi.Text)
+               Forms.Form18.BtnKaraListe.PerformClick()
+               Assert.Equal("11111111111", Forms.Form12.TxtTcKimNo.Text)
+               Assert.Equal("Kaya", Forms.Form12.TxtSoyadi.Text)
                Assert.Equal("", GloTcKimNo)
                OpenLicenceGate()
 
-               Fr.Form18.BtnKay.PerformClick()
+               Forms.Form18.BtnKay.PerformClick()
                Assert.Contains("KARA LİSTEDE", Messages.Single(Function(m) m.StartsWith("Kara Liste")))
                Assert.Equal(1, Sayi("kimlik"))
            End Sub)
@@ -132,7 +118,7 @@ Public Class KimlikTests
                s_AkbsProgPass = "sifre"
                s_AkbsProgDir = "C:\KBS\KBS_Lokal.exe"
                ' Behind the licence's expiry date in veraktar_Click, so called as that handler does.
-               GetType(MDIForm1).GetMethod("F1FLaunchAkbs", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Fr.MDIForm1, {"C:\XML\KBS_1.xml"})
+               GetType(MDIForm1).GetMethod("F1FLaunchAkbs", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.MDIForm1, {"C:\XML\KBS_1.xml"})
            End Sub)
         ' The stand-in runs on its own; its line is complete once it ends with a line feed.
         For i = 1 To 100
@@ -153,18 +139,18 @@ Public Class KimlikTests
                F1FKimlikBildir()
 
                NewData()
-               Ana()
-               Fr.Form21.Show()
+               ShowMain()
+               Forms.Form21.Show()
                OpenLicenceGate()
-               Fr.Form21.BtnGuncelle.PerformClick()
+               Forms.Form21.BtnGuncelle.PerformClick()
                Assert.Equal(2, Sayi("kimlik"))
                Assert.Contains("2 Misafir Eklendi, 0 Misafir Güncellendi", LastMessage())
-               Fr.Form21.BtnGuncelle.PerformClick()
+               Forms.Form21.BtnGuncelle.PerformClick()
                Assert.Equal(2, Sayi("kimlik"))
                Assert.Contains("0 Misafir Eklendi, 0 Misafir Güncellendi", LastMessage())
 
                Scalar("UPDATE kimlik SET OdaNo = '999' WHERE MusAdi = 'Ali'")
-               Fr.Form21.BtnGuncelle.PerformClick()
+               Forms.Form21.BtnGuncelle.PerformClick()
                Assert.Contains("0 Misafir Eklendi, 1 Misafir Güncellendi", LastMessage())
                Assert.Equal("101", Scalar("SELECT OdaNo FROM kimlik WHERE MusAdi = 'Ali'"))
            End Sub)
@@ -177,7 +163,7 @@ Public Class KimlikTests
                Misafir("Ali", Gun, Gun.AddDays(2))
                Misafir("Ali", Gun, Gun.AddDays(2))
                ' Yes: the duplicates of the same arrival; Yes: confirmed.
-               Fr.MDIForm1.MnuDelDuplicate.PerformClick()
+               Forms.MDIForm1.MnuDelDuplicate.PerformClick()
                Assert.EndsWith("|İşlem Tamamlandı...", LastMessage())
                Assert.Equal(1, Sayi("kimlik"))
                Assert.True(File.Exists(GloAppPath & "\A2020AORG.mdb"))

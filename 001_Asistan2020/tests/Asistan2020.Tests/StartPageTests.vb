@@ -10,9 +10,8 @@ Public Class StartPageTests
         Dim Cell As String = Nothing
         Ui(Sub()
                ' The program's main window, without its start-up (database, settings, login).
-               Dim Main = Global.Asistan2020.My.MyProject.Forms.MDIForm1
-               GetType(Form).GetEvent("Load").RemoveEventHandler(Main, [Delegate].CreateDelegate(GetType(EventHandler), Main, "MDIForm1_Load"))
-               Main.Show()
+               ShowMain()
+               Dim Main = Forms.MDIForm1
                Main.MnuRegist.Visible = True
                Answer(Of Form4)(Sub(f)
                                     ' Xvfb has no window manager to activate the dialog.

@@ -78,6 +78,14 @@ Friend Module TestEnv
         Return Global.Asistan2020.My.MyProject.Forms
     End Function
 
+    ''' <summary>The main window shown without its start-up (database, settings, login), so MDI children open.</summary>
+    Public Sub ShowMain()
+        Dim Main = Forms.MDIForm1
+        If Main.Visible Then Return
+        GetType(Form).GetEvent("Load").RemoveEventHandler(Main, [Delegate].CreateDelegate(GetType(EventHandler), Main, "MDIForm1_Load"))
+        Main.Show()
+    End Sub
+
     ''' <summary>The program's folder (My.Application.Info.DirectoryPath): the test output.</summary>
     Public Function ProgramDir() As String
         Return Path.GetDirectoryName(GetType(MDIForm1).Assembly.Location)
