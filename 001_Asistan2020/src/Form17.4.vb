@@ -207,7 +207,7 @@ Partial Class Form17
 
         Dim cmdhan As New Process
 
-        cmdhan.StartInfo.FileName = My.Application.Info.DirectoryPath & "\Runakbs.exe"
+        cmdhan.StartInfo.FileName = My.Application.Info.DirectoryPath & "\RunAkbs.exe"
         cmdhan.StartInfo.WorkingDirectory = My.Application.Info.DirectoryPath
 
         ' Each value is quoted so paths with spaces stay one argument. For example, code 12 and
