@@ -1,6 +1,5 @@
 Imports System.Reflection
 Imports Microsoft.Win32
-Imports MP = Asistan2020.My.MyProject
 
 ''' <summary>The definitions dialog (Form17, "Tanımlar"): each tab's saves, on a fresh database.</summary>
 Public Class Form17Tests
@@ -9,10 +8,10 @@ Public Class Form17Tests
 
     ''' <summary>Opens the dialog as the program's default instance, then passes the licence check.</summary>
     Private Shared Function Open17() As Form17
-        MP.Forms.Form17.Dispose()
-        MP.Forms.Form17.Show()
+        Forms.Form17.Dispose()
+        Forms.Form17.Show()
         OpenLicenceGate()
-        Return MP.Forms.Form17
+        Return Forms.Form17
     End Function
 
     ''' <summary>A mouse click on the row of grid g whose first cell is text.</summary>
@@ -164,8 +163,8 @@ Public Class Form17Tests
                                     Mesaj = l.mesaj.Text
                                     l.Close()
                                 End Sub)
-               MP.Forms.Form9.Dispose()
-               MP.Forms.Form9.ShowDialog()
+               Forms.Form9.Dispose()
+               Forms.Form9.ShowDialog()
                Assert.Equal("İyi çalışmalar...", Mesaj)
 
                ClickRow(f.KulGrd, "Ayşe Kaya")
