@@ -344,6 +344,7 @@ Partial Class Form18
         Me.k_DogTar.Name = "k_DogTar"
         Me.k_DogTar.Size = New System.Drawing.Size(135, 20)
         Me.k_DogTar.TabIndex = 9
+        Me.k_DogTar.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
         '
         'Label11
         '

@@ -66,6 +66,8 @@ Partial Friend Class Form18
 		System.Array.Clear(Q, 0, Q.Length)
 		TstKey(W, "")
 		k_DogTar.Mask = s_DateMask
+		' Mono resets the text format when the mask changes; the empty box must read as s_DateLitr.
+		k_DogTar.TextMaskFormat = MaskFormat.IncludePromptAndLiterals
 		F18FListeDoldur()
 		F18FEkrTmz()
 		' The list of guests staying now is loaded only when this check passes.

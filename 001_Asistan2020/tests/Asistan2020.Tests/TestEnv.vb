@@ -60,7 +60,8 @@ Friend Module TestEnv
 
     ''' <summary>
     ''' A fresh Data folder holding what 001_Asistan2020/Data ships (the database is made from
-    ''' A2020A.sql on first use); GloAppPath points at it. Also clears the dialog state.
+    ''' A2020A.sql on first use); GloAppPath points at it and the sabitler settings are read.
+    ''' Also clears the dialog state.
     ''' </summary>
     Public Function NewData() As String
         Dim Dir = Path.Combine(Path.GetTempPath(), "a2020t_" & Guid.NewGuid().ToString("N"))
@@ -70,6 +71,8 @@ Friend Module TestEnv
         Next
         GloAppPath = Dir
         Messages.Clear() : MsgAnswers.Clear() : Handlers.Clear() : Handled.Clear()
+        ' The settings start-up reads from sabitler (sabit_oku), as a freshly started program has them.
+        GetType(MDIForm1).GetMethod("sabit_oku", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Forms.MDIForm1, Nothing)
         Return Dir
     End Function
 
