@@ -3,16 +3,10 @@ Public Class RoomRackTests
 
     Private Shared ReadOnly Bugun As Date = Date.Today
 
-    Private Shared ReadOnly Property Fr As Asistan2020.My.MyProject.MyForms
-        Get
-            Return Asistan2020.My.MyProject.Forms
-        End Get
-    End Property
-
     ''' <summary>The main window shown without its start-up (database, settings, login), so MDI children open.</summary>
     Private Shared Sub Ana()
-        GetType(Form).GetEvent("Load").RemoveEventHandler(Fr.MDIForm1, [Delegate].CreateDelegate(GetType(EventHandler), Fr.MDIForm1, "MDIForm1_Load"))
-        Fr.MDIForm1.Show()
+        GetType(Form).GetEvent("Load").RemoveEventHandler(Forms.MDIForm1, [Delegate].CreateDelegate(GetType(EventHandler), Forms.MDIForm1, "MDIForm1_Load"))
+        Forms.MDIForm1.Show()
     End Sub
 
     Private Shared Sub Oda(ByVal No As String, ByVal Temiz As Date, Optional ByVal Tel As String = "")
@@ -27,13 +21,13 @@ Public Class RoomRackTests
     ''' <summary>Opens the rack on a fresh database with rooms 101-103 and chooses the cell of room i (0-based).</summary>
     Private Shared Sub Rack(Optional ByVal i As Integer = 0)
         Ana()
-        Fr.MDIForm1.MnuSubRr.PerformClick()
-        Fr.Form2.GrdOdaRack.CurrentCell = Fr.Form2.GrdOdaRack.Item(i, 0)
+        Forms.MDIForm1.MnuSubRr.PerformClick()
+        Forms.Form2.GrdOdaRack.CurrentCell = Forms.Form2.GrdOdaRack.Item(i, 0)
     End Sub
 
     ''' <summary>A cell's lines joined with "|".</summary>
     Private Shared Function Hucre(ByVal i As Integer) As String
-        Return Replace(CStr(Fr.Form2.GrdOdaRack.Item(i, 0).Value), vbCrLf, "|")
+        Return Replace(CStr(Forms.Form2.GrdOdaRack.Item(i, 0).Value), vbCrLf, "|")
     End Function
 
     <Fact>
@@ -56,14 +50,14 @@ Public Class RoomRackTests
                    Assert.Equal("101 - Standart|Dolu: Ali Kaya, Can Kaya|Temizlik Zamanı", Hucre(0))
                    Assert.Equal("102 - Standart|Rezervasyon: Rez Kaya", Hucre(1))
                    Assert.Equal("103 - Standart|Boş", Hucre(2))
-                   Assert.Equal(System.Drawing.Color.LightCoral, Fr.Form2.GrdOdaRack.Item(0, 0).Style.BackColor)
+                   Assert.Equal(System.Drawing.Color.LightCoral, Forms.Form2.GrdOdaRack.Item(0, 0).Style.BackColor)
 
-                   Fr.Form2.MnuTemiz.PerformClick()
+                   Forms.Form2.MnuTemiz.PerformClick()
                    Assert.Equal(Bugun, CDate(Scalar("SELECT temiztrh FROM oda WHERE odano = '101'")))
                    Assert.Equal("101 - Standart|Dolu: Ali Kaya, Can Kaya", Hucre(0))
 
                    Misafir("103", "Yeni", 0, 2)
-                   Fr.Form2.BtnYenile.PerformClick()
+                   Forms.Form2.BtnYenile.PerformClick()
                    Assert.Equal("103 - Standart|Dolu: Yeni Kaya", Hucre(2))
                Finally
                    s_OdaTmzPer = 0
@@ -83,7 +77,7 @@ Public Class RoomRackTests
                    Assert.EndsWith("Temizlik Zamanı", Hucre(0))
                    Assert.DoesNotContain("Temizlik", Hucre(1))
                    s_OdaTmzPer = 0
-                   Fr.Form2.BtnYenile.PerformClick()
+                   Forms.Form2.BtnYenile.PerformClick()
                    Assert.DoesNotContain("Temizlik", Hucre(0))
                Finally
                    s_OdaTmzPer = 0
@@ -97,17 +91,17 @@ Public Class RoomRackTests
                NewData()
                Oda("101", Bugun) : Oda("102", Bugun)
                Rack(1)
-               Fr.Form2.MnuNotYeni.PerformClick()
-               Assert.Equal("102", Fr.Form6.n_OdaNo.Text)
+               Forms.Form2.MnuNotYeni.PerformClick()
+               Assert.Equal("102", Forms.Form6.n_OdaNo.Text)
                OpenLicenceGate()
-               Fr.Form6.n_notlar.Text = "Havlu istendi"
-               Fr.Form6.Command1.PerformClick()
+               Forms.Form6.n_notlar.Text = "Havlu istendi"
+               Forms.Form6.Command1.PerformClick()
                Assert.Equal("102", Scalar("SELECT odano FROM notlar WHERE birakilannot = 'Havlu istendi'"))
 
-               Fr.Form2.Activate()
-               Fr.Form2.MnuNotSon.PerformClick()
-               Assert.Equal("102", Fr.Form6.n_OdaNo.Text)
-               Assert.Equal("Havlu istendi", Fr.Form6.n_notlar.Text)
+               Forms.Form2.Activate()
+               Forms.Form2.MnuNotSon.PerformClick()
+               Assert.Equal("102", Forms.Form6.n_OdaNo.Text)
+               Assert.Equal("Havlu istendi", Forms.Form6.n_notlar.Text)
            End Sub)
     End Sub
 
@@ -118,8 +112,8 @@ Public Class RoomRackTests
                Oda("101", Bugun) : Oda("102", Bugun)
                Misafir("101", "Ali", 0, 1) : Misafir("102", "Veli", 0, 1)
                Rack(1)
-               Fr.Form2.MnuEkstra.PerformClick()
-               Assert.Equal("102", Fr.Form11.CmbOdaNo.Text)
+               Forms.Form2.MnuEkstra.PerformClick()
+               Assert.Equal("102", Forms.Form11.CmbOdaNo.Text)
            End Sub)
     End Sub
 
@@ -130,8 +124,8 @@ Public Class RoomRackTests
                Oda("101", Bugun)
                Misafir("101", "Ali", -1, 2)
                Rack()
-               Fr.Form2.MnuFatura.PerformClick()
-               Dim F = Fr.Form23
+               Forms.Form2.MnuFatura.PerformClick()
+               Dim F = Forms.Form23
                Assert.Equal("Ali Kaya", F.unvan.Text)
                Assert.Equal("12345678901", F.verno.Text)
                Assert.Equal("Oda No : 101", F.dipnot1.Text)
@@ -151,7 +145,7 @@ Public Class RoomRackTests
                Oda("101", Bugun)
                Misafir("101", "Rez", 0, 2, Rez:=1)
                Rack()
-               Fr.Form2.MnuFatura.PerformClick()
+               Forms.Form2.MnuFatura.PerformClick()
                Assert.Contains("Kalan Misafir Yok", LastMessage())
                Assert.False(Application.OpenForms.OfType(Of Form23)().Any())
            End Sub)
@@ -164,12 +158,12 @@ Public Class RoomRackTests
                Oda("101", Bugun, "2101") : Oda("102", Bugun, "2102")
                Misafir("101", "Ali", -1, 1) : Misafir("101", "Ayşe", 0, 1) : Misafir("102", "Eski", -3, -1)
                Ana()
-               Fr.MDIForm1.MnuTelRehber.PerformClick()
-               Dim Satirlar = Function() Fr.Form3.GrdRehber.Rows.Cast(Of DataGridViewRow)().Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.Value)))).ToArray()
+               Forms.MDIForm1.MnuTelRehber.PerformClick()
+               Dim Satirlar = Function() Forms.Form3.GrdRehber.Rows.Cast(Of DataGridViewRow)().Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.Value)))).ToArray()
                Assert.Equal({"101|2101|Ali Kaya, Ayşe Kaya", "102|2102|"}, Satirlar())
-               Fr.Form3.TxtAra.Text = "ayşe"
+               Forms.Form3.TxtAra.Text = "ayşe"
                Assert.Equal({"101|2101|Ali Kaya, Ayşe Kaya"}, Satirlar())
-               Fr.Form3.TxtAra.Text = "102"
+               Forms.Form3.TxtAra.Text = "102"
                Assert.Equal({"102|2102|"}, Satirlar())
            End Sub)
     End Sub
