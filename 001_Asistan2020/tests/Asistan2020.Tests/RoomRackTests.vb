@@ -106,12 +106,27 @@ Public Class RoomRackTests
     End Sub
 
     <Fact>
+    Public Sub RoomRack_GuestRecordOpensTheStayingGuestBeforeAReservation()
+        Ui(Sub()
+               NewData()
+               Oda("101", Bugun) : Oda("102", Bugun)
+               Misafir("102", "Rez", 0, 1, Rez:=1) : Misafir("102", "Veli", -1, 1)
+               Rack(1)
+               Forms.Form2.MnuMisafir.PerformClick()
+               Assert.Equal({"Veli", "102"}, {Forms.Form18.k_Adi.Text, Forms.Form18.k_OdaNo.Text})
+               Assert.Equal(0, GloKimRecNo)
+           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RoomRack_ExtraSpendingSelectsTheRoom()
         Ui(Sub()
                NewData()
                Oda("101", Bugun) : Oda("102", Bugun)
                Misafir("101", "Ali", 0, 1) : Misafir("102", "Veli", 0, 1)
                Rack(1)
+               ' Form11 calls no TstKey: its list runs on the gate the licensed main window opened.
+               OpenLicenceGate()
                Forms.Form2.MnuEkstra.PerformClick()
                Assert.Equal("102", Forms.Form11.CmbOdaNo.Text)
            End Sub)
