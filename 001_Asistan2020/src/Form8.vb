@@ -45,8 +45,8 @@ Partial Friend Class Form8
         End If
     End Sub
 
-    Private Sub GrdBul_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrdBul.CellClick
-        If F8GMod = 55 And e.RowIndex >= 0 Then TxtYol.Text = GrdBul.Item(0, e.RowIndex).Value
+    Private Sub GrdBul_CurrentCellChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GrdBul.CurrentCellChanged
+        If F8GMod = 55 And GrdBul.CurrentRow IsNot Nothing Then TxtYol.Text = GrdBul.CurrentRow.Cells(0).Value
     End Sub
 
     Private Sub BtnSec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSec.Click
