@@ -99,7 +99,9 @@ Public Class Form15Tests
                                      f.BtnDuzenle.PerformClick()
                                      Opened = GloKimRecNo
                                  End Sub)
-               YeniAna().veraktar.PerformClick()
+               YeniAna()
+               ShowMain()
+               Forms.MDIForm1.veraktar.PerformClick()
                Assert.Equal(Veli, Opened)
                Assert.True(Application.OpenForms.OfType(Of Form18)().Any())
            End Sub)

@@ -98,10 +98,11 @@ Public Class ImportTests
                Scalar("INSERT INTO acenta (AcentaAdi, Unvan, VergiDairesi, VergiNo, Adres1, Adres2) VALUES ('ABD', 'Abd AŞ', 'Kadıköy', '999', 'Cad. 2', 'İstanbul')")
                Scalar("INSERT INTO acenta (AcentaAdi, Unvan, VergiDairesi, VergiNo, Adres1, Adres2) VALUES ('ABC', 'ABC Ltd', 'Beyoğlu', '123', 'Sok. 1', 'İstanbul')")
                Scalar("INSERT INTO acenta (AcentaAdi, Unvan) VALUES ('XYZ', 'Xyz')")
+               Form15Tests.YeniAna()
+               ShowMain()
                Dim F23 = Forms.Form23
                F23.Show()
-               ' The invoice is an MDI child of the main window, not shown here: its handler is raised.
-               Dim Bul = Sub() GetType(Form23).GetMethod("BtnMusKodBul_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F23, {F23.BtnMusKodBul, EventArgs.Empty})
+               Dim Bul = Sub() F23.BtnMusKodBul.PerformClick()
                Dim Satir As Integer
                F23.TxtMusKod.Text = "AB"
                Answer(Of Form8)(Sub(f)
