@@ -2,7 +2,6 @@ using KbsOtomasyon.Core;
 using KbsOtomasyon.Core.Models;
 using KbsOtomasyon.Core.Repositories;
 using KbsOtomasyon.Core.Repositories.Access;
-using KbsOtomasyon.IpcContract;
 
 namespace KbsOtomasyon.WinForms;
 
