@@ -596,6 +596,9 @@ public class SekmePaneli : Panel
 
         if (_grid.Rows.Count > 0)
         {
+            // Mono opens the Sec cell of the first added row for editing before its value is set;
+            // cancelling keeps that stale edit from being committed over the row's tick below.
+            _grid.CancelEdit();
             _grid.ClearSelection();
             _grid.Rows[0].Selected = true;
             // The current cell is put on Ad rather than Sec, so with EditOnEnter the first row's

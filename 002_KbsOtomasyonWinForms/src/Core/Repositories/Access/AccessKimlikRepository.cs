@@ -5,7 +5,7 @@ namespace KbsOtomasyon.Core.Repositories.Access;
 
 /// <summary>A2020A.mdb kimlik tablosu. EgmBilSw: 0 gönderilmedi, 1 KBS'ye giriş bildirildi,
 /// 2 bildirildi ama odası KBS'dekinden farklı (yeniden gönderilecek);
-/// KbsCikisSw: 0 KBS çıkışı yapılmadı, 1 yapıldı, 2 denendi ve başarısız (listede kalır).
+/// EgmCikisSw: 0 KBS çıkışı yapılmadı, 1 yapıldı, 2 denendi ve başarısız (listede kalır).
 /// Rezervasyonlar (Rezervasyon &lt;&gt; 0) hiçbir listeye girmez.</summary>
 public class AccessKimlikRepository : IKimlikRepository
 {
@@ -18,9 +18,9 @@ public class AccessKimlikRepository : IKimlikRepository
 
     public List<Kimlik> BekleyenleriGetir(IslemTuru tur) => tur == IslemTuru.Giris
         ? Oku("Rezervasyon = 0 AND CheckOutSw = 0 AND EgmBilSw <> 1")
-        : Oku("Rezervasyon = 0 AND CheckOutSw = 1 AND EgmBilSw <> 0 AND KbsCikisSw <> 1");
+        : Oku("Rezervasyon = 0 AND CheckOutSw = 1 AND EgmBilSw <> 0 AND EgmCikisSw <> 1");
 
-    public List<Kimlik> AktifKonaklayanlariGetir() => Oku("Rezervasyon = 0 AND EgmBilSw <> 0 AND KbsCikisSw <> 1");
+    public List<Kimlik> AktifKonaklayanlariGetir() => Oku("Rezervasyon = 0 AND EgmBilSw <> 0 AND EgmCikisSw <> 1");
 
     public int EgmBilSwGuncelle(int kimRecNo, int deger) => Calistir("UPDATE kimlik SET EgmBilSw = ? WHERE KimRecNo = ?", deger, kimRecNo);
 
@@ -29,7 +29,7 @@ public class AccessKimlikRepository : IKimlikRepository
     public int CikisManuelIsaretle(int kimRecNo) => CikisIslemiTamamla(kimRecNo, true);
 
     public int CikisIslemiTamamla(int kimRecNo, bool basarili) =>
-        Calistir("UPDATE kimlik SET KbsCikisSw = ? WHERE KimRecNo = ?", basarili ? 1 : 2, kimRecNo);
+        Calistir("UPDATE kimlik SET EgmCikisSw = ? WHERE KimRecNo = ?", basarili ? 1 : 2, kimRecNo);
 
     /// <summary>MERNIS bilgilerinden yalnızca boş olan sütunları doldurur; doldurulan sütun sayısını döner.</summary>
     public int MernisBilgileriniGuncelle(int kimRecNo, string? babaAdi, string? anaAdi, string? cinsiyet, DateTime? dogum, string? dogumYeri)
