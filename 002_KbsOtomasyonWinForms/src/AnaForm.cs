@@ -51,9 +51,9 @@ public class AnaForm : Form
 
         Gonderilecekler = new SekmePaneli(this, PanelModu.Gonderilecekler) { Dock = DockStyle.Fill };
         Konaklayanlar = new SekmePaneli(this, PanelModu.Konaklayanlar) { Dock = DockStyle.Fill };
-        var sekme1 = new TabPage("📤 Gönderilecekler");
+        var sekme1 = new TabPage("Gönderilecekler");
         sekme1.Controls.Add(Gonderilecekler);
-        var sekme2 = new TabPage("📋 KBS'ye Gönderilenler");
+        var sekme2 = new TabPage("KBS'ye Gönderilenler");
         sekme2.Controls.Add(Konaklayanlar);
         Sekmeler.TabPages.Add(sekme1);
         Sekmeler.TabPages.Add(sekme2);
