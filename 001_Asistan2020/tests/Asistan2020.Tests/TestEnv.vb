@@ -191,6 +191,8 @@ Friend Module TestEnv
             If f.Modal Then Continue For
             f.Dispose()
         Next
+        ' The main window too when it was never shown: the next test starts with a fresh one.
+        Forms.MDIForm1 = Nothing
         Handled.Clear()
     End Sub
 
