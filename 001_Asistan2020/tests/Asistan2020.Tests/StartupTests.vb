@@ -103,6 +103,16 @@ Public Class StartupTests
                    f.Command1.PerformClick()
                    Assert.EndsWith("|Internet Bağlantısı Kurulamadı Lütfen Tekrar Deneyin", LastMessage())
                    Assert.Equal("", Scalar("SELECT TesisKodu FROM sabitler"))
+                   ' The support-pack mode of the same dialog (DsSurUzt, F2).
+                   f.Close()
+                   ShowMain()
+                   Answer(Of Form7)(Sub(d)
+                                        Assert.Equal("Destek Paketi Etkinleştirme", d.Text)
+                                        Assert.False(d.ChkDmo.Visible)
+                                        d.Close()
+                                    End Sub)
+                   Forms.MDIForm1.DsSurUzt.PerformClick()
+                   Assert.Equal(999, RrActSw)
                End Sub)
         Finally
             WebRequest.DefaultWebProxy = Proxy

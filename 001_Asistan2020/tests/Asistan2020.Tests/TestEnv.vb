@@ -18,6 +18,7 @@ Friend Module TestEnv
     Private DialogTimer As System.Windows.Forms.Timer
     Private ReadOnly Handlers As New List(Of KeyValuePair(Of Type, Action(Of Form)))
     Private ReadOnly Handled As New HashSet(Of Form)
+    Private HandlerFailure As ExceptionDispatchInfo
 
     ''' <summary>The message boxes shown since the last NewData, as "caption|text".</summary>
     Public ReadOnly Messages As New List(Of String)
@@ -55,6 +56,8 @@ Friend Module TestEnv
                      End Try
                  End Sub)
         If Not Done.Wait(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("UI work did not finish: " & String.Join(" / ", Messages))
+        If Failure Is Nothing Then Failure = HandlerFailure
+        HandlerFailure = Nothing
         If Failure IsNot Nothing Then Failure.Throw()
     End Sub
 
@@ -180,7 +183,16 @@ Friend Module TestEnv
                 Dim h = Handlers(i).Value
                 Handlers.RemoveAt(i)
                 Handled.Add(f)
-                h(f)
+                ' Run outside this tick, so message boxes the handler opens are answered too.
+                f.BeginInvoke(New Action(Sub()
+                                             Try
+                                                 h(f)
+                                             Catch ex As Exception
+                                                 ' A failed check inside a dialog fails the test instead of leaving it open.
+                                                 HandlerFailure = ExceptionDispatchInfo.Capture(ex)
+                                                 f.Close()
+                                             End Try
+                                         End Sub))
             End If
         Next
     End Sub
