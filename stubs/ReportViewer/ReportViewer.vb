@@ -1,17 +1,50 @@
-' Stand-in for Microsoft.Reporting.WinForms (the ReportViewer control, not on this machine).
+' Stand-in for Microsoft.Reporting.WinForms (the ReportViewer control, not on this machine): a
+' plain renderer. It reads the .rdlc for its declared parameters, its dataset and the fields its
+' table shows, then shows the text boxes outside the table (title and parameters) above a grid of
+' the rows. Render gives the same as plain text.
+Imports System.IO
+Imports System.Text
 Imports System.Windows.Forms
+Imports System.Xml.Linq
 
 Namespace Global.Microsoft.Reporting.WinForms
 
     Public Class ReportViewer
         Inherits UserControl
-        Public ReadOnly Property LocalReport As New LocalReport()
+        Private Rapor As New LocalReport()
+        Private ReadOnly Baslik As New Label With {.Dock = DockStyle.Top, .AutoSize = True}
+        Private ReadOnly Tablo As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .RowHeadersVisible = False}
         Public Event RenderingComplete As EventHandler(Of RenderingCompleteEventArgs)
 
-        Public Sub Reset()
+        Public Sub New()
+            Controls.Add(Tablo)
+            Controls.Add(Baslik)
         End Sub
 
+        Public ReadOnly Property LocalReport As LocalReport
+            Get
+                Return Rapor
+            End Get
+        End Property
+
+        ''' <summary>Drops the report definition, its data and parameters.</summary>
+        Public Sub Reset()
+            Rapor = New LocalReport()
+            Baslik.Text = ""
+            Tablo.Columns.Clear()
+        End Sub
+
+        ''' <summary>Lays the report out: header lines above, table rows in the grid.</summary>
         Public Sub RefreshReport()
+            Dim Sayfa = Rapor.Hazirla()
+            Baslik.Text = String.Join(Environment.NewLine, Sayfa.Ust)
+            Tablo.Columns.Clear()
+            For Each b In Sayfa.Basliklar
+                Tablo.Columns.Add("c" & Tablo.Columns.Count, b)
+            Next
+            For Each s In Sayfa.Satirlar
+                Tablo.Rows.Add(s)
+            Next
             RaiseEvent RenderingComplete(Me, New RenderingCompleteEventArgs())
         End Sub
     End Class
@@ -20,16 +53,93 @@ Namespace Global.Microsoft.Reporting.WinForms
         Implements IDisposable
         Public Property ReportPath As String
         Public ReadOnly Property DataSources As New List(Of ReportDataSource)
+        Private ReadOnly Degerler As New Dictionary(Of String, String)
 
+        ''' <summary>Sets the values; a name the definition does not declare throws.</summary>
         Public Sub SetParameters(parameters As IEnumerable(Of ReportParameter))
+            Dim Tanimli = Tanim().Descendants(Ad("ReportParameter")).Select(Function(p) CStr(p.Attribute("Name"))).ToList()
+            For Each p In parameters
+                If Not Tanimli.Contains(p.Name) Then Throw New ArgumentException("An attempt was made to set a report parameter '" & p.Name & "' that is not defined in this report.")
+                Degerler(p.Name) = p.Value
+            Next
         End Sub
 
+        ''' <summary>The report as plain text (UTF-8), whatever format is asked for.</summary>
         Public Function Render(format As String, deviceInfo As String, ByRef mimeType As String, ByRef encoding As String, ByRef fileNameExtension As String, ByRef streams As String(), ByRef warnings As Warning()) As Byte()
-            Return New Byte() {}
+            Dim Sayfa = Hazirla()
+            Dim Yazi As New StringBuilder()
+            For Each u In Sayfa.Ust
+                Yazi.AppendLine(u)
+            Next
+            Yazi.AppendLine(String.Join(vbTab, Sayfa.Basliklar))
+            For Each s In Sayfa.Satirlar
+                Yazi.AppendLine(String.Join(vbTab, s))
+            Next
+            mimeType = "text/plain" : encoding = "utf-8" : fileNameExtension = "txt"
+            streams = New String() {} : warnings = New Warning() {}
+            Return System.Text.Encoding.UTF8.GetBytes(Yazi.ToString())
         End Function
 
         Public Sub Dispose() Implements IDisposable.Dispose
+            DataSources.Clear()
+            Degerler.Clear()
         End Sub
+
+        Friend Class Gorunum
+            Public Ust As New List(Of String)
+            Public Basliklar As New List(Of String)
+            Public Satirlar As New List(Of String())
+        End Class
+
+        Private Function Tanim() As XDocument
+            If String.IsNullOrEmpty(ReportPath) OrElse Not File.Exists(ReportPath) Then Throw New FileNotFoundException("The report definition for report '" & ReportPath & "' has not been specified.")
+            Return XDocument.Load(ReportPath)
+        End Function
+
+        Private Shared Function Ad(yerel As String) As XName
+            Return XName.Get(yerel, "http://schemas.microsoft.com/sqlserver/reporting/2008/01/reportdefinition")
+        End Function
+
+        ''' <summary>
+        ''' Reads the definition: text boxes outside the table become header lines, the table's
+        ''' first row its column titles and its second row (=Fields!X.Value) the fields per row.
+        ''' </summary>
+        Friend Function Hazirla() As Gorunum
+            Dim Doc = Tanim()
+            Dim Sayfa As New Gorunum()
+            Dim Tablix = Doc.Descendants(Ad("Tablix")).FirstOrDefault()
+            For Each t In Doc.Descendants(Ad("Textbox")).Where(Function(x) Not x.Ancestors(Ad("Tablix")).Any())
+                Sayfa.Ust.Add(Deger(t, Nothing))
+            Next
+            If Tablix Is Nothing Then Return Sayfa
+            Dim Kume = Doc.Descendants(Ad("DataSet")).First(Function(d) CStr(d.Attribute("Name")) = CStr(Tablix.Element(Ad("DataSetName"))))
+            Dim Kaynak = DataSources.FirstOrDefault(Function(d) d.Name = CStr(Kume.Attribute("Name")))
+            If Kaynak Is Nothing Then Throw New InvalidOperationException("A data source instance has not been supplied for the data source '" & CStr(Kume.Attribute("Name")) & "'.")
+            Dim Alanlar = Kume.Descendants(Ad("Field")).ToDictionary(Function(f) CStr(f.Attribute("Name")), Function(f) CStr(f.Element(Ad("DataField"))))
+            Dim Satirlar = Tablix.Descendants(Ad("TablixRow")).ToList()
+            Dim Hucreler = Satirlar(1).Descendants(Ad("Textbox")).ToList()
+            Sayfa.Basliklar.AddRange(Satirlar(0).Descendants(Ad("Textbox")).Select(Function(t) Deger(t, Nothing)))
+            For Each r As DataRow In CType(Kaynak.Value, DataTable).Rows
+                Sayfa.Satirlar.Add(Hucreler.Select(Function(t) Deger(t, r, Alanlar)).ToArray())
+            Next
+            Return Sayfa
+        End Function
+
+        ''' <summary>A text box's value: plain text, =Parameters!X.Value or =Fields!X.Value.</summary>
+        Private Function Deger(t As XElement, r As DataRow, Optional Alanlar As Dictionary(Of String, String) = Nothing) As String
+            Dim Ifade = String.Concat(t.Descendants(Ad("Value")).Select(Function(v) v.Value))
+            Dim Parca = Ifade.Split("!"c, "."c)
+            If Ifade.StartsWith("=Parameters!") Then
+                Dim Sonuc As String = Nothing
+                Degerler.TryGetValue(Parca(1), Sonuc)
+                Return If(Sonuc, "")
+            End If
+            If Ifade.StartsWith("=Fields!") And r IsNot Nothing Then
+                Dim Kolon = Alanlar(Parca(1))
+                Return If(r.Table.Columns.Contains(Kolon), Convert.ToString(r(Kolon)), "")
+            End If
+            Return Ifade
+        End Function
     End Class
 
     Public Class ReportDataSource
