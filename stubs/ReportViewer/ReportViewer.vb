@@ -101,16 +101,15 @@ Namespace Global.Microsoft.Reporting.WinForms
         End Function
 
         ''' <summary>
-        ''' Reads the definition: text boxes outside the table become header lines, the table's
+        ''' Reads the definition: text boxes outside the table become header lines (blank ones left
+        ''' out), the table's
         ''' first row its column titles and its second row (=Fields!X.Value) the fields per row.
         ''' </summary>
         Friend Function Hazirla() As Gorunum
             Dim Doc = Tanim()
             Dim Sayfa As New Gorunum()
             Dim Tablix = Doc.Descendants(Ad("Tablix")).FirstOrDefault()
-            For Each t In Doc.Descendants(Ad("Textbox")).Where(Function(x) Not x.Ancestors(Ad("Tablix")).Any())
-                Sayfa.Ust.Add(Deger(t, Nothing))
-            Next
+            Sayfa.Ust.AddRange(Doc.Descendants(Ad("Textbox")).Where(Function(x) Not x.Ancestors(Ad("Tablix")).Any()).Select(Function(t) Deger(t, Nothing)).Where(Function(u) u.Trim() <> ""))
             If Tablix Is Nothing Then Return Sayfa
             Dim Kume = Doc.Descendants(Ad("DataSet")).First(Function(d) CStr(d.Attribute("Name")) = CStr(Tablix.Element(Ad("DataSetName"))))
             Dim Kaynak = DataSources.FirstOrDefault(Function(d) d.Name = CStr(Kume.Attribute("Name")))
@@ -136,7 +135,11 @@ Namespace Global.Microsoft.Reporting.WinForms
             End If
             If Ifade.StartsWith("=Fields!") And r IsNot Nothing Then
                 Dim Kolon = Alanlar(Parca(1))
-                Return If(r.Table.Columns.Contains(Kolon), Convert.ToString(r(Kolon)), "")
+                If Not r.Table.Columns.Contains(Kolon) Then Return ""
+                Dim Hucre = r(Kolon)
+                ' A date without time of day shows as a short date, as the report's format would.
+                If TypeOf Hucre Is Date AndAlso CDate(Hucre).TimeOfDay = TimeSpan.Zero Then Return CDate(Hucre).ToShortDateString()
+                Return Convert.ToString(Hucre)
             End If
             Return Ifade
         End Function
