@@ -24,7 +24,7 @@ End Sub
 
 Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command2.Click
         'TARIHLERI KONTROL ET.
-        If (RTrim(k_GelTar.Text) <> RTrim(s_DateLitr)) And (RTrim(k_GitTar.Text) <> RTrim(s_DateLitr)) Then
+        If (k_GelTar.Text <> s_DateLitr) And (k_GitTar.Text <> s_DateLitr) Then
             ' Dates are compared as OLE Automation day numbers, so a later arrival date stops the
             ' dialog before any filter is built.
             If (DateValue(k_GelTar.Text).ToOADate > DateValue(k_GitTar.Text).ToOADate) Then
@@ -37,15 +37,15 @@ Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs A
         ' condition of its own.
         GloRapSQL = ""
 
-        If (RTrim(k_GelTar.Text) <> RTrim(s_DateLitr)) And (RTrim(k_GitTar.Text) <> RTrim(s_DateLitr)) Then
+        If (k_GelTar.Text <> s_DateLitr) And (k_GitTar.Text <> s_DateLitr) Then
             ' Both dates given: only stays that cover the whole range match. For the range 10–12,
             ' a stay from the 9th to the 13th matches, but one from the 11th to the 14th does not.
             GloRapSQL = " AND kimlik.GelisTarihi <= " & DateValue(k_GelTar.Text).ToOADate & " AND kimlik.AyrilisTarihi >= " & DateValue(k_GitTar.Text).ToOADate
         Else
-            If RTrim(k_GelTar.Text) <> RTrim(s_DateLitr) Then
+            If k_GelTar.Text <> s_DateLitr Then
                 ' With only one date given, the filter keeps stays that cover that single day.
                 GloRapSQL = " AND kimlik.GelisTarihi <= " & DateValue(k_GelTar.Text).ToOADate & " AND kimlik.AyrilisTarihi >= " & DateValue(k_GelTar.Text).ToOADate
-            ElseIf RTrim(k_GitTar.Text) <> RTrim(s_DateLitr) Then
+            ElseIf k_GitTar.Text <> s_DateLitr Then
                 GloRapSQL = " AND kimlik.GelisTarihi <= " & DateValue(k_GitTar.Text).ToOADate & " AND kimlik.AyrilisTarihi >= " & DateValue(k_GitTar.Text).ToOADate
             End If
         End If
@@ -57,7 +57,7 @@ Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs A
         If Trim(k_BabaAdi.Text) <> "" Then GloRapSQL = GloRapSQL & " AND kimlik.BabaAdi = '" & SqlStr(k_BabaAdi.Text) & "'"
         If Trim(k_AnaAdi.Text) <> "" Then GloRapSQL = GloRapSQL & " AND kimlik.AnaAdi = '" & SqlStr(k_AnaAdi.Text) & "'"
         If Trim(k_DogYer.Text) <> "" Then GloRapSQL = GloRapSQL & " AND kimlik.DogumYeri = '" & SqlStr(k_DogYer.Text) & "'"
-        If RTrim(k_DogTar.Text) <> RTrim(s_DateLitr) Then GloRapSQL = GloRapSQL & " AND kimlik.DogumTarihi = " & DateValue(k_DogTar.Text).ToOADate
+        If k_DogTar.Text <> s_DateLitr Then GloRapSQL = GloRapSQL & " AND kimlik.DogumTarihi = " & DateValue(k_DogTar.Text).ToOADate
         If Trim(k_KimSeriNo.Text) <> "" Then GloRapSQL = GloRapSQL & " AND kimlik.KimlikSeriNo = '" & SqlStr(k_KimSeriNo.Text) & "'"
         ' The code sits in the last five characters of the item. The Space(5) padding lets shorter
         ' items work too: "Türkiye … TC" gives "TC". Index 0 is the blank item and means no
@@ -176,7 +176,7 @@ Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs A
 
     End Sub
     Private Sub k_DogTar_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles k_DogTar.Leave
-        If RTrim(k_DogTar.Text) <> RTrim(s_DateLitr) Then
+        If k_DogTar.Text <> s_DateLitr Then
             If Not IsDate(k_DogTar.Text) Then
                 MsgBox("Doğum Tarihi Yanlış Girildi")
                 k_DogTar.Focus()
@@ -193,7 +193,7 @@ Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs A
     End Sub
 
     Private Sub k_GelTar_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles k_GelTar.Leave
-        If RTrim(k_GelTar.Text) <> RTrim(s_DateLitr) Then
+        If k_GelTar.Text <> s_DateLitr Then
             If Not IsDate(k_GelTar.Text) Then
                 MsgBox("Geliş Tarihi Yanlış Girildi")
                 k_GelTar.Focus()
@@ -209,7 +209,7 @@ Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs A
 
     End Sub
     Private Sub k_GitTar_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles k_GitTar.Leave
-        If RTrim(k_GitTar.Text) <> RTrim(s_DateLitr) Then
+        If k_GitTar.Text <> s_DateLitr Then
             If Not IsDate(k_GitTar.Text) Then
                 MsgBox("Ayrılış Tarihi Yanlış Girildi")
                 k_GitTar.Focus()
