@@ -123,6 +123,10 @@ Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs A
         k_GelTar.Mask = s_DateMask
         k_GitTar.Mask = s_DateMask
         k_DogTar.Mask = s_DateMask
+        ' Mono resets the text format when the mask changes; the empty boxes must read as s_DateLitr.
+        k_GelTar.TextMaskFormat = MaskFormat.IncludePromptAndLiterals
+        k_GitTar.TextMaskFormat = MaskFormat.IncludePromptAndLiterals
+        k_DogTar.TextMaskFormat = MaskFormat.IncludePromptAndLiterals
 
         RpAction = 0  'iptali gösterir.
 

@@ -125,7 +125,7 @@ Partial Friend Class MDIForm1
         s_DateMask = Space(Len(dumdate)) : s_DateLitr = s_DateMask
 
         ' For "22.11.1998" against "16.09.2012", the mask becomes "00.00.0000" and s_DateLitr
-        ' becomes "  .  .", keeping only the separators.
+        ' becomes "  .  .    ", keeping only the separators.
         For x = 1 To Len(dumdate)
             'iki tarihde farkli olan haneler icin maskeye 0 yaz
             If Mid(dumdate, x, 1) <> Mid(var, x, 1) Then
@@ -135,8 +135,6 @@ Partial Friend Class MDIForm1
                 Mid(s_DateLitr, x, 1) = Mid(dumdate, x, 1)
             End If
         Next
-        ' An empty masked box gives its text without the trailing blanks here (Mono).
-        s_DateLitr = RTrim(s_DateLitr)
 
         'ay hanelerinde farkli olan yerlere maskede ? koy
         dumdate = Format(DateSerial(2012, 11, 22), "d")
