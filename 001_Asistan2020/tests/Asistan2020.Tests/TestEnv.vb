@@ -18,6 +18,7 @@ Friend Module TestEnv
     Private DialogTimer As System.Windows.Forms.Timer
     Private ReadOnly Handlers As New List(Of KeyValuePair(Of Type, Action(Of Form)))
     Private ReadOnly Handled As New HashSet(Of Form)
+    Private HandlerFailure As ExceptionDispatchInfo
 
     ''' <summary>The message boxes shown since the last NewData, as "caption|text".</summary>
     Public ReadOnly Messages As New List(Of String)
@@ -55,12 +56,15 @@ Friend Module TestEnv
                      End Try
                  End Sub)
         If Not Done.Wait(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("UI work did not finish: " & String.Join(" / ", Messages))
+        If Failure Is Nothing Then Failure = HandlerFailure
+        HandlerFailure = Nothing
         If Failure IsNot Nothing Then Failure.Throw()
     End Sub
 
     ''' <summary>
     ''' A fresh Data folder holding what 001_Asistan2020/Data ships (the database is made from
-    ''' A2020A.sql on first use); GloAppPath points at it. Also clears the dialog state.
+    ''' A2020A.sql on first use); GloAppPath points at it and the sabitler settings are read.
+    ''' Also clears the dialog state.
     ''' </summary>
     Public Function NewData() As String
         Dim Dir = Path.Combine(Path.GetTempPath(), "a2020t_" & Guid.NewGuid().ToString("N"))
@@ -70,6 +74,8 @@ Friend Module TestEnv
         Next
         GloAppPath = Dir
         Messages.Clear() : MsgAnswers.Clear() : Handlers.Clear() : Handled.Clear()
+        ' The settings start-up reads from sabitler (sabit_oku), as a freshly started program has them.
+        GetType(MDIForm1).GetMethod("sabit_oku", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Forms.MDIForm1, Nothing)
         Return Dir
     End Function
 
@@ -77,6 +83,14 @@ Friend Module TestEnv
     Public Function Forms() As Global.Asistan2020.My.MyProject.MyForms
         Return Global.Asistan2020.My.MyProject.Forms
     End Function
+
+    ''' <summary>The main window shown without its start-up (database, settings, login), so MDI children open.</summary>
+    Public Sub ShowMain()
+        Dim Main = Forms.MDIForm1
+        If Main.Visible Then Return
+        GetType(Form).GetEvent("Load").RemoveEventHandler(Main, [Delegate].CreateDelegate(GetType(EventHandler), Main, "MDIForm1_Load"))
+        Main.Show()
+    End Sub
 
     ''' <summary>The program's folder (My.Application.Info.DirectoryPath): the test output.</summary>
     Public Function ProgramDir() As String
@@ -169,7 +183,16 @@ Friend Module TestEnv
                 Dim h = Handlers(i).Value
                 Handlers.RemoveAt(i)
                 Handled.Add(f)
-                h(f)
+                ' Run outside this tick, so message boxes the handler opens are answered too.
+                f.BeginInvoke(New Action(Sub()
+                                             Try
+                                                 h(f)
+                                             Catch ex As Exception
+                                                 ' A failed check inside a dialog fails the test instead of leaving it open.
+                                                 HandlerFailure = ExceptionDispatchInfo.Capture(ex)
+                                                 f.Close()
+                                             End Try
+                                         End Sub))
             End If
         Next
     End Sub
@@ -180,6 +203,8 @@ Friend Module TestEnv
             If f.Modal Then Continue For
             f.Dispose()
         Next
+        ' The main window too when it was never shown: the next test starts with a fresh one.
+        Forms.MDIForm1 = Nothing
         Handled.Clear()
     End Sub
 
