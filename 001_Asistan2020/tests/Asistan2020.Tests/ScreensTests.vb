@@ -11,29 +11,21 @@ Imports System.Reflection
 ''' </summary>
 Public Class ScreensTests
 
-    ''' <summary>
-    ''' Runs Body on the UI thread on a fresh database, with the settings the main window's start-up
-    ''' reads under LANG=C; they are put back to their defaults afterwards.
-    ''' </summary>
+    ''' <summary>Runs Body on the UI thread on a fresh database; the tax rate is put back afterwards.</summary>
     Private Shared Sub Ekran(ByVal Body As Action)
         Ui(Sub()
                NewData()
-               s_DateMask = "00/00/0000" : s_DateLitr = "  /  /    " : GloDecSpec = Asc(".") : RrActSw = 0
+               RrActSw = 0
                Try
                    Body()
                Finally
-                   s_DateMask = "" : s_DateLitr = "" : GloDecSpec = 0 : s_KonVer = 0
+                   s_KonVer = 0
                End Try
            End Sub)
     End Sub
 
-    ''' <summary>A new main window without its start-up (database, settings, login), so MDI children show.</summary>
     Private Shared Function Ana() As MDIForm1
-        If Not Forms.MDIForm1.Visible Then
-            Forms.MDIForm1.Dispose()
-            GetType(Form).GetEvent("Load").RemoveEventHandler(Forms.MDIForm1, [Delegate].CreateDelegate(GetType(EventHandler), Forms.MDIForm1, "MDIForm1_Load"))
-            Forms.MDIForm1.Show()
-        End If
+        ShowMain()
         Return Forms.MDIForm1
     End Function
 
@@ -374,8 +366,7 @@ Public Class ScreensTests
         Answer(Of FatForm)(Sub(ff)
                                Is1(ff)
                                If Not Kaydet Then MsgAnswers.Enqueue(MsgBoxResult.No)
-                               ' Closing asks a question: after this tick, so the question gets answered.
-                               ff.BeginInvoke(New Action(AddressOf ff.BtnExt.PerformClick))
+                               ff.BtnExt.PerformClick()
                            End Sub)
         Ana().FatFormDiz.PerformClick()
     End Sub
@@ -423,9 +414,8 @@ Public Class ScreensTests
                    Assert.Equal(0, f.GrdFatList.Rows.Cast(Of DataGridViewRow)().Count(Function(r) CStr(r.Cells(0).Value) <> ""))
                    f.TxtMusKod.Text = "AC"
                    Answer(Of Form8)(Sub(x)
-                                        RrKimRecNo = CInt(Scalar("SELECT MusteriNo FROM acenta"))
-                                        RrActSw = 99
-                                        x.Close()
+                                        x.GrdBul.CurrentCell = x.GrdBul.Rows(0).Cells(0)
+                                        x.BtnSec.PerformClick()
                                     End Sub)
                    f.BtnMusKodBul.PerformClick()
                    Assert.Equal({"ACME", "Acme AŞ", "Kadıköy", "Cad. 1"}, {f.TxtMusKod.Text, f.unvan.Text, f.verda.Text, f.adrs1.Text})
