@@ -219,7 +219,7 @@ Friend Class Form7
 
     If "abucrdoelfig" = Microsoft.VisualBasic.Chr(Q(W)) & Microsoft.VisualBasic.Chr(Q(W + 1)) & Microsoft.VisualBasic.Chr(Q(W + 20)) & Microsoft.VisualBasic.Chr(Q(W + 2)) & Microsoft.VisualBasic.Chr(Q(W + 17)) & Microsoft.VisualBasic.Chr(Q(W + 3)) & Microsoft.VisualBasic.Chr(Q(W + 14)) & Microsoft.VisualBasic.Chr(Q(W + 4)) & Microsoft.VisualBasic.Chr(Q(W + 11)) & Microsoft.VisualBasic.Chr(Q(W + 5)) & Microsoft.VisualBasic.Chr(Q(W + 8)) & Microsoft.VisualBasic.Chr(Q(W + 6)) Then Me.Close() : Exit Sub
 
-    Process.Start("http://www.zalvevex.com.tr/update/ChckAccInf.aspx?CallPrmI=" & Trim(TesKod.Text) & "&CallPrmII=" & UprBb7)
+    Process.Start("xdg-open", "http://www.zalvevex.com.tr/update/ChckAccInf.aspx?CallPrmI=" & Trim(TesKod.Text) & "&CallPrmII=" & UprBb7)
     Exit Sub
 
 Nrmofc:

@@ -212,7 +212,7 @@ Partial Friend Class MDIForm1
 
                     ' The five characters at W + 21 to W + 25 go into the query string after
                     ' trimming.
-                    System.Diagnostics.Process.Start("http://www.vendor.example/destekpaketi.aspx?CallPrmI=" & Trim(Chr(Q(W + 21)) & Chr(Q(W + 22)) & Chr(Q(W + 23)) & Chr(Q(W + 24)) & Chr(Q(W + 25))))
+                    System.Diagnostics.Process.Start("xdg-open", "http://www.vendor.example/destekpaketi.aspx?CallPrmI=" & Trim(Chr(Q(W + 21)) & Chr(Q(W + 22)) & Chr(Q(W + 23)) & Chr(Q(W + 24)) & Chr(Q(W + 25))))
 
                     System.Windows.Forms.Application.DoEvents()
                 End If
@@ -237,7 +237,7 @@ Partial Friend Class MDIForm1
 
 
 
-            System.Diagnostics.Process.Start("http://www.vendor.example/destekpaketi.aspx?CallPrmI=" & Trim(Chr(Q(W + 21)) & Chr(Q(W + 22)) & Chr(Q(W + 23)) & Chr(Q(W + 24)) & Chr(Q(W + 25))))
+            System.Diagnostics.Process.Start("xdg-open", "http://www.vendor.example/destekpaketi.aspx?CallPrmI=" & Trim(Chr(Q(W + 21)) & Chr(Q(W + 22)) & Chr(Q(W + 23)) & Chr(Q(W + 24)) & Chr(Q(W + 25))))
 
         End If
 

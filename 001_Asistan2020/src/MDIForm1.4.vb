@@ -111,7 +111,7 @@ Partial Friend Class MDIForm1
     End Sub
 
     Public Sub ProgUpdat_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _Toolbar1_Button17.Click, ProgUpdat.Click
-        Process.Start("http://www.zalvevex.com.tr/kimlikbildirimupdate.htm")
+        Process.Start("xdg-open", "http://www.zalvevex.com.tr/kimlikbildirimupdate.htm")
     End Sub
 
     Public Sub tanimsub_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _Toolbar1_Button4.Click, tanimsub.Click

@@ -251,7 +251,7 @@ L0:
 
 
     Private Sub MnuWebXml_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuWebXml.Click
-        System.Diagnostics.Process.Start("http://www.zalvevex.com.tr/destek/webxml.aspx")
+        System.Diagnostics.Process.Start("xdg-open", "http://www.zalvevex.com.tr/destek/webxml.aspx")
     End Sub
 
     Private Sub ReStartOtoAkbs()
