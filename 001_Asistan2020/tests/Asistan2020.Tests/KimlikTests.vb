@@ -97,10 +97,15 @@ Public Class KimlikTests
                Misafir("Veli", Gun.AddDays(-3), Gun)
                Misafir("Rez", Gun, Gun.AddDays(1), 1)
                Misafir("Eski", Gun.AddDays(-9), Gun.AddDays(-5))
-               RpBasTar = Gun : RpBitTar = Gun
+               ' "XML Dosyası Hazırla": the range in Form15, then the file.
+               ShowMain()
                OpenLicenceGate()
-               F1FKimlikBildir()
-               Dim Adlar = XDocument.Parse(File.ReadAllText(GloImgStr)).Descendants("MusAdi").Select(Function(x) x.Value)
+               Answer(Of Form15)(Sub(f)
+                                     f.DtpBas.Value = Gun : f.DtpBit.Value = Gun
+                                     f.BtnTamam.PerformClick()
+                                 End Sub)
+               Forms.MDIForm1.veraktar.PerformClick()
+               Dim Adlar = XDocument.Load(Directory.GetFiles(Dizin, "KBS_*.xml").Single()).Descendants("MusAdi").Select(Function(x) x.Value)
                Assert.Equal({"Veli", "Ali"}, Adlar)
 
                RpBasTar = Gun.AddDays(30) : RpBitTar = RpBasTar
