@@ -84,6 +84,37 @@ Public Class StartupTests
            End Sub)
     End Sub
 
+    ''' <summary>Stands for the process ending: End reaches ProjectData.EndApp.</summary>
+    Private Class ProgramEnded
+        Inherits Exception
+    End Class
+
+    Private Shared Function EndApp() As Boolean
+        Throw New ProgramEnded()
+    End Function
+
+    <Fact>
+    Public Sub LoginEndsTheProgramAtTheThirdWrongTry()
+        Dim Hook As New HarmonyLib.Harmony("login.end")
+        Hook.Patch(GetType(CompilerServices.ProjectData).GetMethod("EndApp"), prefix:=New HarmonyLib.HarmonyMethod(GetType(StartupTests).GetMethod("EndApp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)))
+        Try
+            Ui(Sub()
+                   NewData()
+                   Dim f = New Form9()
+                   f.Show()
+                   For i = 1 To 2
+                       f.kullanici.Text = "x" : f.sifre.Text = "y"
+                       f.kaydet.PerformClick()
+                   Next
+                   f.kullanici.Text = "x" : f.sifre.Text = "y"
+                   Assert.Throws(Of ProgramEnded)(Sub() f.kaydet.PerformClick())
+                   Assert.Equal("3 kez hatalı kullanıcı kodu veya şifre girdiniz. Program kendini kapatıyor...", f.mesaj.Text)
+               End Sub)
+        Finally
+            Hook.UnpatchAll("login.end")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub ActivationChecksTheMailAddressAndFailsWithNoServer()
         Dim Proxy = WebRequest.DefaultWebProxy
