@@ -62,7 +62,8 @@ Public Class ImportTests
         Ui(Sub()
                Dim Eski = EskiDb(Path.Combine(NewData(), "Eski"))
                Dim Ana = Form15Tests.YeniAna()
-               Answer(Of Form)(Sub(f)
+               ' Mono's file dialog window (its first start may say the Desktop folder is missing).
+               Answer(GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic), Sub(f)
                                    Dim Fld = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Ana.OpenFileDialog1)
                                    CType(Fld("fileNameComboBox"), ComboBox).Text = Eski
                                    CType(Fld("openSaveButton"), Button).PerformClick()

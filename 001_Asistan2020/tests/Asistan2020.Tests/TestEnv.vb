@@ -19,6 +19,7 @@ Friend Module TestEnv
     Private ReadOnly Handlers As New List(Of KeyValuePair(Of Type, Action(Of Form)))
     Private ReadOnly Handled As New HashSet(Of Form)
     Private HandlerFailure As ExceptionDispatchInfo
+    Private Stuck As String
 
     ''' <summary>The message boxes shown since the last NewData, as "caption|text".</summary>
     Public ReadOnly Messages As New List(Of String)
@@ -27,6 +28,7 @@ Friend Module TestEnv
 
     ''' <summary>Runs body on the UI thread all tests share and rethrows what it threw.</summary>
     Public Sub Ui(ByVal body As Action)
+        If Stuck IsNot Nothing Then Throw New TimeoutException("An earlier test left the UI thread stuck: " & Stuck)
         If UiThread Is Nothing Then
             UiThread = New Thread(Sub()
                                       ' With no entry assembly under the test runner, My.Application.Info would
@@ -55,7 +57,11 @@ Friend Module TestEnv
                          Done.Set()
                      End Try
                  End Sub)
-        If Not Done.Wait(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("UI work did not finish: " & String.Join(" / ", Messages))
+        If Not Done.Wait(TimeSpan.FromMinutes(2)) Then
+            ' The UI thread is stuck in a dialog: the tests after this one fail at once.
+            Stuck = "UI work did not finish: " & String.Join(" / ", Messages)
+            Throw New TimeoutException(Stuck)
+        End If
         If Failure Is Nothing Then Failure = HandlerFailure
         HandlerFailure = Nothing
         If Failure IsNot Nothing Then Failure.Throw()
@@ -153,7 +159,12 @@ Friend Module TestEnv
 
     ''' <summary>Runs handler on the next form of type T that shows (a modal dialog, say).</summary>
     Public Sub Answer(Of T As Form)(ByVal handler As Action(Of T))
-        Handlers.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) handler(CType(f, T))))
+        Answer(GetType(T), Sub(f) handler(CType(f, T)))
+    End Sub
+
+    ''' <summary>The same for a form type the tests can't name (Mono's file dialog window, say).</summary>
+    Public Sub Answer(ByVal formType As Type, ByVal handler As Action(Of Form))
+        Handlers.Add(New KeyValuePair(Of Type, Action(Of Form))(formType, handler))
     End Sub
 
     ''' <summary>The last message box text shown, or "".</summary>
