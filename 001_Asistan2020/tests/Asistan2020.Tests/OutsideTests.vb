@@ -28,9 +28,8 @@ Public Class OutsideTests
         Try
             Ui(Sub()
                    NewData()
-                   Dim Main As New MDIForm1()
-                   GetType(Form).GetEvent("Load").RemoveEventHandler(Main, [Delegate].CreateDelegate(GetType(EventHandler), Main, "MDIForm1_Load"))
-                   Main.Show()
+                   ShowMain()
+                   Dim Main = Forms.MDIForm1
                    OpenLicenceGate()
                    body(Main)
                End Sub)

@@ -3,12 +3,6 @@ Public Class RoomRackTests
 
     Private Shared ReadOnly Bugun As Date = Date.Today
 
-    ''' <summary>The main window shown without its start-up (database, settings, login), so MDI children open.</summary>
-    Private Shared Sub Ana()
-        GetType(Form).GetEvent("Load").RemoveEventHandler(Forms.MDIForm1, [Delegate].CreateDelegate(GetType(EventHandler), Forms.MDIForm1, "MDIForm1_Load"))
-        Forms.MDIForm1.Show()
-    End Sub
-
     Private Shared Sub Oda(ByVal No As String, ByVal Temiz As Date, Optional ByVal Tel As String = "")
         Scalar("INSERT INTO oda (odano, odatipi, temiztrh, telefon) VALUES (?, 1, ?, ?)", No, Temiz, Tel)
     End Sub
@@ -20,7 +14,7 @@ Public Class RoomRackTests
 
     ''' <summary>Opens the rack on a fresh database with rooms 101-103 and chooses the cell of room i (0-based).</summary>
     Private Shared Sub Rack(Optional ByVal i As Integer = 0)
-        Ana()
+        ShowMain()
         Forms.MDIForm1.MnuSubRr.PerformClick()
         Forms.Form2.GrdOdaRack.CurrentCell = Forms.Form2.GrdOdaRack.Item(i, 0)
     End Sub
@@ -172,7 +166,7 @@ Public Class RoomRackTests
                NewData()
                Oda("101", Bugun, "2101") : Oda("102", Bugun, "2102")
                Misafir("101", "Ali", -1, 1) : Misafir("101", "Ayşe", 0, 1) : Misafir("102", "Eski", -3, -1)
-               Ana()
+               ShowMain()
                Forms.MDIForm1.MnuTelRehber.PerformClick()
                Dim Satirlar = Function() Forms.Form3.GrdRehber.Rows.Cast(Of DataGridViewRow)().Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.Value)))).ToArray()
                Assert.Equal({"101|2101|Ali Kaya, Ayşe Kaya", "102|2102|"}, Satirlar())
