@@ -38,6 +38,13 @@ Namespace Global.System.Data.OleDb
         End Sub
     End Class
 
+    Public Class OleDbException
+        Inherits Common.DbException
+        Public Sub New(ByVal message As String)
+            MyBase.New(message)
+        End Sub
+    End Class
+
     Public Class OleDbCommand
         Implements IDisposable
 
@@ -58,6 +65,9 @@ Namespace Global.System.Data.OleDb
         ' The SQLite command: Jet SQL translated, each placeholder bound to the parameter of its position.
         Friend Function Hazirla() As Mono.Data.Sqlite.SqliteCommand
             Dim Sayi As Integer
+            ' Jet refuses an empty statement or one holding a NUL character (SQLite would stop reading
+            ' at the NUL and run nothing).
+            If String.IsNullOrWhiteSpace(CommandText) OrElse CommandText.Contains(ChrW(0)) Then Throw New OleDbException("Invalid SQL statement; expected 'DELETE', 'INSERT', 'PROCEDURE', 'SELECT', or 'UPDATE'.")
             Dim Kmt As Mono.Data.Sqlite.SqliteCommand = Connection.Sq.CreateCommand()
             Kmt.CommandText = JetSql.JetCevir(CommandText, Sayi)
             For i As Integer = 0 To Math.Min(Sayi, Parameters.Liste.Count) - 1
@@ -73,7 +83,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Function ExecuteReader() As OleDbDataReader
-            Return New OleDbDataReader With {.R = Hazirla().ExecuteReader()}
+            Return New OleDbDataReader With {.R = Hazirla().ExecuteReader(), .Kmt = Me}
         End Function
 
         Public Function ExecuteScalar() As Object
