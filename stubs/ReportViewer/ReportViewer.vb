@@ -1,9 +1,10 @@
 ' Stand-in for Microsoft.Reporting.WinForms (the ReportViewer control, not on this machine): a
 ' plain renderer. It reads the .rdlc for its declared parameters, its dataset and the fields its
-' table shows, then shows the text boxes outside the table (title and parameters) above a grid of
-' the rows. Render gives the same as plain text.
+' table shows, then shows the text boxes outside the table (title, parameters, totals) above a grid
+' of the rows, grouped and sorted as the table says. Render gives the same as plain text.
 Imports System.IO
 Imports System.Text
+Imports System.Text.RegularExpressions
 Imports System.Windows.Forms
 Imports System.Xml.Linq
 
@@ -54,6 +55,8 @@ Namespace Global.Microsoft.Reporting.WinForms
         Public Property ReportPath As String
         Public ReadOnly Property DataSources As New List(Of ReportDataSource)
         Private ReadOnly Degerler As New Dictionary(Of String, String)
+        Private Alanlar As Dictionary(Of String, String)
+        Private Tablo As DataTable
 
         ''' <summary>Sets the values; a name the definition does not declare throws.</summary>
         Public Sub SetParameters(parameters As IEnumerable(Of ReportParameter))
@@ -102,46 +105,80 @@ Namespace Global.Microsoft.Reporting.WinForms
 
         ''' <summary>
         ''' Reads the definition: text boxes outside the table become header lines (blank ones left
-        ''' out), the table's
-        ''' first row its column titles and its second row (=Fields!X.Value) the fields per row.
+        ''' out), the table's first row its column titles and its second row the cells per row. The
+        ''' row member holding the Group gives the rows: one per value of its GroupExpression (one
+        ''' per data row without one), in the order of its SortExpressions.
         ''' </summary>
         Friend Function Hazirla() As Gorunum
             Dim Doc = Tanim()
             Dim Sayfa As New Gorunum()
             Dim Tablix = Doc.Descendants(Ad("Tablix")).FirstOrDefault()
-            Sayfa.Ust.AddRange(Doc.Descendants(Ad("Textbox")).Where(Function(x) Not x.Ancestors(Ad("Tablix")).Any()).Select(Function(t) Deger(t, Nothing)).Where(Function(u) u.Trim() <> ""))
+            Dim Veri As DataRow() = Nothing
+            If Tablix IsNot Nothing Then
+                Dim Kume = Doc.Descendants(Ad("DataSet")).First(Function(d) CStr(d.Attribute("Name")) = CStr(Tablix.Element(Ad("DataSetName"))))
+                Dim Kaynak = DataSources.FirstOrDefault(Function(d) d.Name = CStr(Kume.Attribute("Name")))
+                If Kaynak Is Nothing Then Throw New InvalidOperationException("A data source instance has not been supplied for the data source '" & CStr(Kume.Attribute("Name")) & "'.")
+                Alanlar = Kume.Descendants(Ad("Field")).ToDictionary(Function(f) CStr(f.Attribute("Name")), Function(f) CStr(f.Element(Ad("DataField"))))
+                Tablo = CType(Kaynak.Value, DataTable)
+                Veri = Tablo.Rows.Cast(Of DataRow)().ToArray()
+            End If
+            Sayfa.Ust.AddRange(Doc.Descendants(Ad("Textbox")).Where(Function(x) Not x.Ancestors(Ad("Tablix")).Any()).Select(Function(t) Deger(t, Veri)).Where(Function(u) u.Trim() <> ""))
             If Tablix Is Nothing Then Return Sayfa
-            Dim Kume = Doc.Descendants(Ad("DataSet")).First(Function(d) CStr(d.Attribute("Name")) = CStr(Tablix.Element(Ad("DataSetName"))))
-            Dim Kaynak = DataSources.FirstOrDefault(Function(d) d.Name = CStr(Kume.Attribute("Name")))
-            If Kaynak Is Nothing Then Throw New InvalidOperationException("A data source instance has not been supplied for the data source '" & CStr(Kume.Attribute("Name")) & "'.")
-            Dim Alanlar = Kume.Descendants(Ad("Field")).ToDictionary(Function(f) CStr(f.Attribute("Name")), Function(f) CStr(f.Element(Ad("DataField"))))
             Dim Satirlar = Tablix.Descendants(Ad("TablixRow")).ToList()
             Dim Hucreler = Satirlar(1).Descendants(Ad("Textbox")).ToList()
             Sayfa.Basliklar.AddRange(Satirlar(0).Descendants(Ad("Textbox")).Select(Function(t) Deger(t, Nothing)))
-            For Each r As DataRow In CType(Kaynak.Value, DataTable).Rows
-                Sayfa.Satirlar.Add(Hucreler.Select(Function(t) Deger(t, r, Alanlar)).ToArray())
+            Dim Uye = Tablix.Element(Ad("TablixRowHierarchy")).Descendants(Ad("TablixMember")).First(Function(m) m.Element(Ad("Group")) IsNot Nothing)
+            Dim Gruplar As IEnumerable(Of DataRow()) = Veri.Select(Function(r) {r})
+            Dim Grup = Uye.Element(Ad("Group")).Descendants(Ad("GroupExpression")).FirstOrDefault()
+            If Grup IsNot Nothing Then Gruplar = Veri.GroupBy(Function(r) Hesapla(Grup.Value, {r})).Select(Function(g) g.ToArray()).ToList()
+            Dim Sirali As IOrderedEnumerable(Of DataRow()) = Nothing
+            For Each Sira In Uye.Elements(Ad("SortExpressions")).Elements(Ad("SortExpression")).Select(Function(x) x.Element(Ad("Value")).Value)
+                Sirali = If(Sirali Is Nothing, Gruplar.OrderBy(Function(g) Hesapla(Sira, g)), Sirali.ThenBy(Function(g) Hesapla(Sira, g)))
+            Next
+            For Each g In If(Sirali, Gruplar)
+                Sayfa.Satirlar.Add(Hucreler.Select(Function(t) Deger(t, g)).ToArray())
             Next
             Return Sayfa
         End Function
 
-        ''' <summary>A text box's value: plain text, =Parameters!X.Value or =Fields!X.Value.</summary>
-        Private Function Deger(t As XElement, r As DataRow, Optional Alanlar As Dictionary(Of String, String) = Nothing) As String
-            Dim Ifade = String.Concat(t.Descendants(Ad("Value")).Select(Function(v) v.Value))
-            Dim Parca = Ifade.Split("!"c, "."c)
-            If Ifade.StartsWith("=Parameters!") Then
+        ''' <summary>A text box's value as shown; its rows (a group's, or all) are its expression's scope.</summary>
+        Private Function Deger(t As XElement, Satirlar As DataRow()) As String
+            Dim Sonuc = Hesapla(String.Concat(t.Descendants(Ad("Value")).Select(Function(v) v.Value)), Satirlar)
+            ' A date without time of day shows as a short date, as the report's format would.
+            If TypeOf Sonuc Is Date AndAlso CDate(Sonuc).TimeOfDay = TimeSpan.Zero Then Return CDate(Sonuc).ToShortDateString()
+            Return Convert.ToString(Sonuc)
+        End Function
+
+        ''' <summary>
+        ''' An expression's value: plain text, =Parameters!X.Value, =Fields!X.Value (of the first of
+        ''' the rows); any other expression (Sum, Count, arithmetic, Mod, &amp;) worked out by
+        ''' DataTable.Compute over the rows.
+        ''' </summary>
+        Private Function Hesapla(Ifade As String, Satirlar As DataRow()) As Object
+            If Not Ifade.StartsWith("=") Then Return Ifade
+            Dim Tek = Regex.Match(Ifade, "^=(Fields|Parameters)!(\w+)\.Value$")
+            If Tek.Success AndAlso Tek.Groups(1).Value = "Parameters" Then
                 Dim Sonuc As String = Nothing
-                Degerler.TryGetValue(Parca(1), Sonuc)
+                Degerler.TryGetValue(Tek.Groups(2).Value, Sonuc)
                 Return If(Sonuc, "")
             End If
-            If Ifade.StartsWith("=Fields!") And r IsNot Nothing Then
-                Dim Kolon = Alanlar(Parca(1))
-                If Not r.Table.Columns.Contains(Kolon) Then Return ""
-                Dim Hucre = r(Kolon)
-                ' A date without time of day shows as a short date, as the report's format would.
-                If TypeOf Hucre Is Date AndAlso CDate(Hucre).TimeOfDay = TimeSpan.Zero Then Return CDate(Hucre).ToShortDateString()
-                Return Convert.ToString(Hucre)
-            End If
-            Return Ifade
+            If Satirlar Is Nothing OrElse Satirlar.Length = 0 Then Return ""
+            If Tek.Success Then Return If(Tablo.Columns.Contains(Alanlar(Tek.Groups(2).Value)), Satirlar(0)(Alanlar(Tek.Groups(2).Value)), "")
+            Dim Cevrik = Regex.Replace(Ifade.Substring(1), "Fields!(\w+)\.Value", Function(m) "[" & Alanlar(m.Groups(1).Value) & "]")
+            Cevrik = Regex.Replace(Cevrik, "Parameters!(\w+)\.Value", Function(m)
+                                                                         Dim Sayi As Double
+                                                                         Dim Metin = CStr(Hesapla("=" & m.Value, Nothing))
+                                                                         If Double.TryParse(Metin, Sayi) Then Return Sayi.ToString(Globalization.CultureInfo.InvariantCulture)
+                                                                         Return "'" & Metin.Replace("'", "''") & "'"
+                                                                     End Function)
+            Cevrik = Cevrik.Replace(" Mod ", " % ").Replace("&", "+").Replace("""", "'")
+            Dim Kapsam = Tablo.Clone()
+            For Each r In Satirlar
+                Kapsam.ImportRow(r)
+            Next
+            If Regex.IsMatch(Cevrik, "\b(Sum|Count)\(") Then Return Kapsam.Compute(Cevrik, "")
+            Kapsam.Columns.Add("~", GetType(Object), Cevrik)
+            Return Kapsam.Rows(0)("~")
         End Function
     End Class
 

@@ -96,8 +96,6 @@ Public Class RaporTests
     <InlineData("MnuGidMisList", -6, -5, "Eva")>
     <InlineData("MnuGunMusList", 0, 0, "Ali|Ayşe")>
     <InlineData("MnuKasRap", 0, 0, "250")>
-    <InlineData("YaşGruplarınaGöreMüşterilerToolStripMenuItem", -10, 0, "35|40")>
-    <InlineData("MilliyetlerineGöreMüşterilerToolStripMenuItem", -10, 0, "Türkiye|Türkiye|Germany")>
     Public Sub RaporOgesiSatirlariGosterir(ByVal Oge As String, ByVal Bas As Integer, ByVal Bit As Integer, ByVal Beklenen As String)
         Rapor(Sub()
                   Aralik(T.AddDays(Bas), T.AddDays(Bit))
@@ -210,6 +208,38 @@ Public Class RaporTests
               End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The by-country report shows the clipped stay as dates; the cash report the day's total and
+    ''' the cash total (carry-over 50 from yesterday's payment, today's 250).
+    ''' </summary>
+    <Fact>
+    Public Sub UlkeRaporuTarihleriKasaRaporuToplamlari()
+        Rapor(Sub()
+                  Aralik(DateSerial(2024, 2, 1), DateSerial(2024, 2, 15))
+                  Tikla("ToolStripMenuItem4")
+                  Assert.Equal("Türkiye|TC|02/10/2024|02/15/2024", String.Join("|", Satirlar().Single()))
+                  Aralik(T, T)
+                  Tikla("MnuKasRap")
+                  Dim Satir = Ust().Split({vbCrLf, vbLf}, StringSplitOptions.None)
+                  Assert.Equal("250", Satir(Array.FindIndex(Satir, Function(u) u.EndsWith("Hareketler Toplamı")) + 1))
+                  Assert.Equal("300", Satir(Array.FindIndex(Satir, Function(u) u.EndsWith("Kasa Toplamı")) + 1))
+              End Sub)
+    End Sub
+
+    ''' <summary>The age and nationality charts count the guests of each ten-year group and country.</summary>
+    <Fact>
+    Public Sub YasVeMilliyetGruplariniSayar()
+        Rapor(Sub()
+                  Scalar("UPDATE kimlik SET DogumTarihi = ? WHERE MusAdi = 'Eva'", DateSerial(Year(T) - 38, 6, 1))
+                  Aralik(T.AddDays(-10), T)
+                  Tikla("YaşGruplarınaGöreMüşterilerToolStripMenuItem")
+                  Assert.Equal({"30–39|2", "40–49|1"}, Satirlar().Select(Function(s) String.Join("|", s)).ToArray())
+                  Aralik(T.AddDays(-10), T)
+                  Tikla("MilliyetlerineGöreMüşterilerToolStripMenuItem")
+                  Assert.Equal({"Germany|1", "Türkiye|2"}, Satirlar().Select(Function(s) String.Join("|", s)).ToArray())
+              End Sub)
+    End Sub
+
     <Fact>
     Public Sub DolulukOraniAylaraGoreUcYildanUzunAralikReddedilir()
         Rapor(Sub()
@@ -217,10 +247,10 @@ Public Class RaporTests
                   Tikla("AyBazındaDolulukOranıToolStripMenuItem")
                   Assert.Null(Acik())
                   Assert.Contains("3 Yıllık", LastMessage())
-                  Aralik(DateSerial(2024, 1, 1), DateSerial(2024, 3, 31))
+                  Aralik(DateSerial(2023, 11, 1), DateSerial(2024, 2, 29))
                   Tikla("AyBazındaDolulukOranıToolStripMenuItem")
-                  ' 10 nights of February 2024 over 5 rooms and 29 days: 6 %.
-                  Assert.Equal({"Mart=0", "Ocak=0", "Şubat=6"}, Satirlar().Select(Function(s) s(2) & "=" & s(3)).OrderBy(Function(x) x).ToArray())
+                  ' 10 nights of February 2024 over 5 rooms and 29 days: 6 %; the months in calendar order.
+                  Assert.Equal({"2023|11|Kasım|0", "2023|12|Aralık|0", "2024|1|Ocak|0", "2024|2|Şubat|6"}, Satirlar().Select(Function(s) String.Join("|", s)).ToArray())
               End Sub)
     End Sub
 
