@@ -129,6 +129,9 @@ public class SekmePaneli : Panel
             if (_grid.IsCurrentCellDirty && _grid.CurrentCell is DataGridViewCheckBoxCell)
                 _grid.CommitEdit(DataGridViewDataErrorContexts.Commit);
         };
+        // Mono never raises CurrentCellDirtyStateChanged for a checkbox click; the click itself
+        // commits the tick, so CellValueChanged and the count follow at once.
+        _grid.CellContentClick += (s, e) => { if (e.ColumnIndex == _grid.Columns[COL_SEC]?.Index) _grid.CommitEdit(DataGridViewDataErrorContexts.Commit); };
 
         _grid.CellValueChanged += (s, e) =>
         {

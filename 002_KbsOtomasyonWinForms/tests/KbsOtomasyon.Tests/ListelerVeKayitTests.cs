@@ -40,16 +40,19 @@ public class ListelerVeKayitTests
     {
         using var o = new Ortam(baglan: false);
         var a = o.Misafir("101", "Ali", "Veli", GecerliTc);
-        o.Misafir("102", "Can", "Kaya", "12345678901");
+        var b = o.Misafir("102", "Can", "Kaya", "12345678901");
         o.Misafir("105", "Ada", "Su", "23456789138", egm: 1, checkOut: 1);
         o.Baglan();
         var g = o.Form.Gonderilecekler;
 
-        Alan<CheckBox>(g, "_headerCheckBox").Checked = true;
+        Tikla(g, b, "Sec"); // tek tıklama: kutu da sayım da hemen değişir
+        Assert.True((bool)Satir(g, b).Cells["Sec"].Value);
         Assert.Equal("3 kayıt (2 giriş, 1 çıkış) / 3 işaretli", o.Form.LblSayim.Text);
         Isaretle(g, a, false);
         Assert.Equal("3 kayıt (2 giriş, 1 çıkış) / 2 işaretli", o.Form.LblSayim.Text);
         Assert.False(Alan<CheckBox>(g, "_headerCheckBox").Checked);
+        Alan<CheckBox>(g, "_headerCheckBox").Checked = true;
+        Assert.Equal("3 kayıt (2 giriş, 1 çıkış) / 3 işaretli", o.Form.LblSayim.Text);
 
         o.Form.Sekmeler.SelectedIndex = 1;
         Assert.Equal("1 kayıt / 0 işaretli", o.Form.LblSayim.Text);
