@@ -47,6 +47,7 @@ public class AnaForm : Form
 
         Kbs = new KbsIstemci(() => Ayarlar);
         Kbs.DuyuruGeldi += d => Duyuru.Goster(d.Seviye, d.Baslik, d.Mesaj, d.Link, d.LinkMetni);
+        Kbs.OturumUyarisiKalkti += Duyuru.Gizle;
         Kbs.OdaDegisenlerGuncellendi += OdaDegisenleriIsle;
 
         Gonderilecekler = new SekmePaneli(this, PanelModu.Gonderilecekler) { Dock = DockStyle.Fill };

@@ -27,11 +27,14 @@ public class KbsIstemci
     private readonly Func<Ayarlar?> _ayar;
     private string _oturum = "";
     private Dictionary<string, int> _uyrukKodlari = new(StringComparer.OrdinalIgnoreCase);
+    private bool _oturumUyarisi; // açılamayan oturumun uyarısı bantta
 
     public KbsIstemci(Func<Ayarlar?> ayar) => _ayar = ayar;
 
     /// <summary>Oturum cevabındaki duyuru ya da açılamayan oturumun uyarısı.</summary>
     public event Action<KbsDuyuru>? DuyuruGeldi;
+    /// <summary>Açılamayan oturumun uyarısından sonra oturum duyurusuz açıldı: uyarı kalkar.</summary>
+    public event Action? OturumUyarisiKalkti;
     /// <summary>Son mutabakattan sonra: odası KBS'dekinden farklı misafirler.</summary>
     public event Action<IReadOnlyDictionary<int, string>>? OdaDegisenlerGuncellendi;
 
@@ -60,12 +63,15 @@ public class KbsIstemci
                     _oturum = A(cevap.Xml, "Oturum");
                     if (cevap.Xml.Element("Duyuru") is { } d)
                         DuyuruGeldi?.Invoke(new KbsDuyuru(A(d, "Seviye"), A(d, "Baslik"), d.Value.Trim(), A(d, "Link"), A(d, "LinkMetni")));
+                    else if (_oturumUyarisi) OturumUyarisiKalkti?.Invoke();
+                    _oturumUyarisi = false;
                     return (true, cevap.Mesaj);
                 }
                 hata = cevap.Mesaj + (cevap.HataKodu.Length > 0 ? " [" + cevap.HataKodu + "]" : "");
             }
             catch (Exception ex) { hata = "KBS'ye ulaşılamadı: " + ex.Message; }
         }
+        _oturumUyarisi = true;
         DuyuruGeldi?.Invoke(new KbsDuyuru("uyari", "KBS oturumu açılamadı", hata, "", ""));
         return (false, hata);
     }

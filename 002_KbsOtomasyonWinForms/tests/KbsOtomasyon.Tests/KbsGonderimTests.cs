@@ -108,7 +108,7 @@ public class KbsGonderimTests
     }
 
     [Fact]
-    public void YanlisSifre_OturumAcilmaz_HicbirSeyGonderilmez()
+    public void YanlisSifre_OturumAcilmaz_HicbirSeyGonderilmez_DogruSifreUyariyiKaldirir()
     {
         using var o = new Ortam(baglan: false);
         var t = Tc(o);
@@ -123,6 +123,11 @@ public class KbsGonderimTests
         Assert.True(o.Form.Duyuru.Visible);
         Assert.Equal("uyari", Alan<string>(o.Form.Duyuru, "_seviye"));
         Assert.True(o.Form.BtnIsle.Enabled);
+
+        o.Form.Ayarlar!.Sifre = "s"; // duyurusuz açılan oturum uyarıyı kaldırır
+        o.Isle();
+        Assert.Equal(1, Egm(o, t));
+        Assert.False(o.Form.Duyuru.Visible);
     }
 
     [Fact]
