@@ -85,7 +85,8 @@ internal sealed class DuyuruBandi : Panel
     private void LinkiAc()
     {
         if (string.IsNullOrEmpty(_linkUrl)) return;
-        try { Process.Start(new ProcessStartInfo(_linkUrl) { UseShellExecute = true }); } catch { /* ignore */ }
+        // Mono runs no handler for a bare URL: the link goes to the desktop's opener (xdg-open).
+        try { Process.Start("xdg-open", _linkUrl); } catch { /* ignore */ }
     }
 
     protected override void OnMouseDown(MouseEventArgs e)

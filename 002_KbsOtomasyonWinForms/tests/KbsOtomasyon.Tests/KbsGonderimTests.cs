@@ -159,5 +159,16 @@ public class KbsGonderimTests
         Assert.True(o.Form.Duyuru.Visible);
         Assert.Equal("Bakım  —  Bu gece 02:00'de bakım var", Alan<string>(o.Form.Duyuru, "_tamMetin"));
         Assert.Equal("https://kbs.example/duyuru", Alan<string>(o.Form.Duyuru, "_linkUrl"));
+
+        // "Detaylar →": bağlantı masaüstünün açıcısına (PATH'teki xdg-open, yanındaki kaydedici) gider.
+        var dizin = AppDomain.CurrentDomain.BaseDirectory;
+        var kayit = Path.Combine(dizin, "xdg-open.exe.log");
+        var yol = Environment.GetEnvironmentVariable("PATH");
+        File.Delete(kayit);
+        Environment.SetEnvironmentVariable("PATH", dizin + ":" + yol);
+        try { Tikla(o.Form.Duyuru, Alan<System.Drawing.Rectangle>(o.Form.Duyuru, "_linkRect")); }
+        finally { Environment.SetEnvironmentVariable("PATH", yol); }
+        o.Bekle(() => File.Exists(kayit) && File.ReadAllText(kayit).EndsWith("\n"), "xdg-open");
+        Assert.Equal("\"https://kbs.example/duyuru\"\n", File.ReadAllText(kayit));
     }
 }
