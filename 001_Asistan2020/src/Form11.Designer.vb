@@ -152,6 +152,7 @@ Partial Class Form11
         Me.Column1.HeaderText = "Oda No"
         Me.Column1.Name = "Column1"
         Me.Column1.ReadOnly = True
+        Me.Column1.Width = 100
         '
         'Column2
         '
@@ -162,6 +163,7 @@ Partial Class Form11
         Me.Column2.HeaderText = "Tarih"
         Me.Column2.Name = "Column2"
         Me.Column2.ReadOnly = True
+        Me.Column2.Width = 100
         '
         'Column3
         '
@@ -180,6 +182,7 @@ Partial Class Form11
         Me.Column4.DefaultCellStyle = DataGridViewCellStyle4
         Me.Column4.HeaderText = "Tutar (TL)"
         Me.Column4.Name = "Column4"
+        Me.Column4.Width = 100
         '
         'Column5
         '

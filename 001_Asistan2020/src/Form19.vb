@@ -30,11 +30,12 @@ Public Class Form19
             End If
 
             GloSockGelDat = Encoding.Default.GetString(State1.buffer, 0, ReceiveDataLen1)
+            ' Shown on the form's own thread (controls are not safe from this one), in the order
+            ' received.
+            Me.BeginInvoke(New Action(Of String)(Sub(GelDat) TextBox1.Text = TextBox1.Text & GelDat), GloSockGelDat)
             ' The bytes are already decoded into GloSockGelDat, so the next receive can reuse the
             ' same buffer.
             CliSock.BeginReceive(State1.buffer, 0, 1024, SocketFlags.None, New AsyncCallback(AddressOf ReceiveCallback), State1)
-
-            TextBox1.Text = TextBox1.Text & GloSockGelDat
         Catch ex As Exception
             Me.Text = "Telefon Görüşmeleri Monitör (Off Line)"
         End Try
@@ -66,6 +67,12 @@ Public Class Form19
         End If
     End Sub
 
+
+    Private Sub Monitor_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
+        ' Closed (or disposed by the menu before it shows again), the monitor lets the exchange go,
+        ' so its calls reach the phone-calls report.
+        CliSock.Close()
+    End Sub
 
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
         If Len(TextBox1.Text) > 10000 Then

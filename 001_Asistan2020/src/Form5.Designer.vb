@@ -78,6 +78,7 @@ Partial Class Form5
         DataGridViewCellStyle4.Font = New System.Drawing.Font("Verdana", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         DataGridViewCellStyle4.ForeColor = System.Drawing.Color.Black
         Me.ShrListGrd.RowsDefaultCellStyle = DataGridViewCellStyle4
+        Me.ShrListGrd.RowTemplate.Height = 30
         Me.ShrListGrd.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.ShrListGrd.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.ShrListGrd.Size = New System.Drawing.Size(460, 266)

@@ -48,6 +48,13 @@ Module Santral
     Private Sub Gonder(ByVal SntLSatir As String)
         Dim SntLVeri = Encoding.Default.GetBytes(SntLSatir & vbCrLf)
         For Each SntLIstemci In SntGIstemciler.ToArray()
+            ' A client that has closed its end (readable with nothing to read) would swallow the
+            ' line: it is dropped first.
+            If SntLIstemci.Client.Poll(0, SelectMode.SelectRead) AndAlso SntLIstemci.Client.Available = 0 Then
+                SntGIstemciler.Remove(SntLIstemci)
+                SntLIstemci.Close()
+                Continue For
+            End If
             Try
                 SntLIstemci.GetStream().Write(SntLVeri, 0, SntLVeri.Length)
             Catch ex As Exception When TypeOf ex Is IOException Or TypeOf ex Is InvalidOperationException Or TypeOf ex Is ObjectDisposedException

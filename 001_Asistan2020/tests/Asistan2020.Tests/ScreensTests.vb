@@ -99,6 +99,8 @@ Public Class ScreensTests
                OpenLicenceGate()
                Cagir(f, "F5FListFlags")
                Assert.Equal("Londra|Berlin|Moskova|Dubai|Yeni Delhi|Tokyo|New York|Sidney", Izgara(g, {1}))
+               ' Rows too low for their font show no text under Mono.
+               Assert.InRange(g.Rows(0).Height, g.RowsDefaultCellStyle.Font.Height + 2, 40)
                ' Each city's time is the time now moved by its offset (to the minute).
                For i = 0 To 7
                    Dim Fark As Double = (TimeSpan.Parse(CStr(g.Item(2, i).Value)) - Date.Now.TimeOfDay).TotalMinutes - 60 * g.Item(3, i).Value - g.Item(4, i).Value
@@ -209,6 +211,8 @@ Public Class ScreensTests
                Assert.Equal("3,12.5,12.5,0,3,101,Not 12.5,0|2,10,0,10,4,101,Not 10,0|3,1250,1250,0,4,İşletme,Not 1,250.00,0|2,70,0,70,4,İşletme,Not 70,0",
                             Tablo("SELECT ekstrakodu, birimfiyat, borc, alacak, islemturu, odano, aciklama, deletesw FROM cari WHERE tarih = " & Bugun & " ORDER BY carino"))
                Assert.Equal("İşletme,Gider,1250|İşletme,Gelir,70", Izgara(f.HarListGrd, {0, 2, 3}))
+               ' Room, date and amount are as wide as .NET makes a column with no width of its own.
+               Assert.Equal({100, 100, 100}, {f.HarListGrd.Columns(0).Width, f.HarListGrd.Columns(1).Width, f.HarListGrd.Columns(3).Width})
 
                ' A row clicked is edited in place.
                Cagir(f, "HarListGrd_CellMouseUp", f.HarListGrd, Tik(0))
@@ -297,7 +301,7 @@ Public Class ScreensTests
     ' ---- Phone monitor ----
 
     <Fact>
-    Public Sub Form19_ShowsTheExchangesCallLinesOnLineAndIsOffLineWithoutIt()
+    Public Sub Form19_ShowsTheExchangesCallLinesOnLineAndIsOffLineWithoutItAndLetsItGoWhenClosed()
         Ekran(Sub()
                Ana().PhoneMonitor.PerformClick()
                Assert.Equal("Telefon Görüşmeleri Monitör (Off Line)", Forms.Form19.Text)
@@ -308,6 +312,8 @@ Public Class ScreensTests
                    Ana().PhoneMonitor.PerformClick()
                    Dim f = Forms.Form19
                    Assert.Equal("Telefon Görüşmeleri Monitör (On Line)", f.Text)
+                   Dim Is1 As New List(Of Integer)
+                   AddHandler f.TextBox1.TextChanged, Sub() Is1.Add(Threading.Thread.CurrentThread.ManagedThreadId)
                    Dim Satirlar = "05.03.2021 14:07 101 02125551234 95" & vbCrLf & "05.03.2021 14:09 102 05321112233 30" & vbCrLf
                    Dim Bekle = Sub(Kosul As Func(Of Boolean))
                                    Dim Son = Date.Now.AddSeconds(10)
@@ -320,10 +326,20 @@ Public Class ScreensTests
                        c.GetStream().Write(b, 0, b.Length)
                        Bekle(Function() f.TextBox1.Text = Satirlar)
                        Assert.Equal(Satirlar, f.TextBox1.Text)
+                       ' Set on the form's own thread only.
+                       Assert.Equal({Threading.Thread.CurrentThread.ManagedThreadId}, Is1.Distinct())
                    End Using
                    ' The exchange closing the link leaves it off line.
                    Bekle(Function() f.Text.EndsWith("(Off Line)"))
                    Assert.Equal("Telefon Görüşmeleri Monitör (Off Line)", f.Text)
+                   ' Closed, the monitor closes its link: the exchange reads its end.
+                   Baglanti = Santral.AcceptTcpClientAsync()
+                   Ana().PhoneMonitor.PerformClick()
+                   Forms.Form19.Close()
+                   Using c = Baglanti.Result
+                       c.ReceiveTimeout = 5000
+                       Assert.Equal(0, c.GetStream().Read(New Byte(0) {}, 0, 1))
+                   End Using
                Finally
                    Santral.Stop()
                End Try
