@@ -13,6 +13,9 @@ Partial Public Class FatForm
     ''' later one paints over the earlier.
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        ' Mono's printer page (an empty clip: it knows no size) counts in points, the layout in
+        ' hundredths of an inch.
+        If e.Graphics.VisibleClipBounds.IsEmpty Then e.Graphics.ScaleTransform(0.72, 0.72)
         ' Empty text draws nothing here. In the right-aligned form it also measures zero wide, so
         ' the field simply leaves a gap.
         e.Graphics.DrawString(_FatLbl_00.Text, New Font(_FatLbl_00.Font.Name, _FatLbl_00.Font.SizeInPoints), New SolidBrush(_FatLbl_00.ForeColor), _FatLbl_00.Left * 2, _FatLbl_00.Top * 2)

@@ -661,6 +661,9 @@ Partial Class Form23
     End Sub
 
     Private Sub FatPrtDoc_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles FatPrtDoc.PrintPage
+        ' Mono's printer page (an empty clip: it knows no size) counts in points, the layout in
+        ' hundredths of an inch.
+        If e.Graphics.VisibleClipBounds.IsEmpty Then e.Graphics.ScaleTransform(0.72, 0.72)
         ' F23GTmpSw doubles as the loop counter, and the reset to 999 afterwards drops any row
         ' selection. Column 0 "0" hides a field. "2" draws from the x position, and other values
         ' right-align the text to end there. Coordinates are columns 7 and 6, doubled. The font is
