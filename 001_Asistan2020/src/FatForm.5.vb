@@ -9,15 +9,17 @@ Partial Class FatForm
     ''' settings.
     ''' </summary>
     Private Sub FatForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' PageSettings.Bounds is in hundredths of an inch. Halving it and assigning it to the
+        ' PageSettings.Bounds is in hundredths of an inch. On .NET it is the whole page at 0, 0.
+        ' Mono's starts at the left and top margins and leaves the margins out on both sides; its
+        ' margins are equal, so twice X and Y add them back. Halving the page and assigning it to the
         ' pixel Width makes the form a scaled preview of the page. A page 850 wide gives a form
         ' 425 pixels wide. An odd width such as 827 gives 413.5, and VB rounds that to the even
         ' 414.
-        Width = PrintDocument1.DefaultPageSettings.Bounds.Width / 2
+        Width = (PrintDocument1.DefaultPageSettings.Bounds.Width + 2 * PrintDocument1.DefaultPageSettings.Bounds.X) / 2
         ' Same scaling for the height. A page 1169 high gives 584.5, which rounds to the even 584.
         ' Because VB rounds half to even, an odd page size can come out one pixel lower than
         ' expected.
-        Height = PrintDocument1.DefaultPageSettings.Bounds.Height / 2
+        Height = (PrintDocument1.DefaultPageSettings.Bounds.Height + 2 * PrintDocument1.DefaultPageSettings.Bounds.Y) / 2
         BtnExt.Top = 3
         ' Positioned from the right edge, so this must run after Width is set above. Moved
         ' earlier, it would use the designer width and the button would sit off the scaled form.

@@ -25,7 +25,7 @@ Public Class Form19
             ' Zero bytes means the service closed the link; no further receive is posted, so the
             ' title stays off line.
             If ReceiveDataLen1 = 0 Then
-                Me.Text = "Telefon Görüşmeleri Monitör (Off Line)"
+                OffLineGoster()
                 Exit Sub
             End If
 
@@ -37,9 +37,15 @@ Public Class Form19
             ' same buffer.
             CliSock.BeginReceive(State1.buffer, 0, 1024, SocketFlags.None, New AsyncCallback(AddressOf ReceiveCallback), State1)
         Catch ex As Exception
-            Me.Text = "Telefon Görüşmeleri Monitör (Off Line)"
+            OffLineGoster()
         End Try
 
+    End Sub
+
+    ' Set on the form's own thread. A receive that ends after the window has closed (closing it
+    ' closes CliSock) leaves the window alone.
+    Private Sub OffLineGoster()
+        If Not IsDisposed Then BeginInvoke(New Action(Sub() Me.Text = "Telefon Görüşmeleri Monitör (Off Line)"))
     End Sub
 
     Private Sub Monitor_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -332,14 +332,23 @@ Public Class ScreensTests
                    ' The exchange closing the link leaves it off line.
                    Bekle(Function() f.Text.EndsWith("(Off Line)"))
                    Assert.Equal("Telefon Görüşmeleri Monitör (Off Line)", f.Text)
-                   ' Closed, the monitor closes its link: the exchange reads its end.
+                   ' Disposed by the menu when opened again, or closed, the monitor closes its
+                   ' link: the exchange reads its end, and the receive left waiting changes
+                   ' nothing on the closed window.
                    Baglanti = Santral.AcceptTcpClientAsync()
                    Ana().PhoneMonitor.PerformClick()
-                   Forms.Form19.Close()
-                   Using c = Baglanti.Result
-                       c.ReceiveTimeout = 5000
-                       Assert.Equal(0, c.GetStream().Read(New Byte(0) {}, 0, 1))
-                   End Using
+                   Dim Eski = Forms.Form19
+                   For Each Kapat As Action In {Sub() Ana().PhoneMonitor.PerformClick(), Sub() Forms.Form19.Close()}
+                       Using c = Baglanti.Result
+                           Baglanti = Santral.AcceptTcpClientAsync()
+                           Kapat()
+                           c.ReceiveTimeout = 5000
+                           Assert.Equal(0, c.GetStream().Read(New Byte(0) {}, 0, 1))
+                       End Using
+                   Next
+                   Threading.Thread.Sleep(500)
+                   Application.DoEvents()
+                   Assert.Equal("Telefon Görüşmeleri Monitör (On Line)", Eski.Text)
                Finally
                    Santral.Stop()
                End Try
@@ -475,6 +484,9 @@ Public Class ScreensTests
                    Dim L = Function(x As Label) x.Left & "," & x.Top & "," & x.Visible
                    Dizayn(Sub(ff)
                               ff.FtMnuA4Def.PerformClick()
+                              ' Half the A4 page, with every field at least partly inside the window.
+                              Assert.Equal(New Size(414, 584), ff.Size)
+                              Assert.Empty(ff.Controls.OfType(Of Label)().Where(Function(x) x.Visible AndAlso Not ff.ClientRectangle.IntersectsWith(x.Bounds)).Select(Function(x) x.Name))
                               Yer.Add(L(ff._FatLbl_54) & " " & L(ff._FatLbl_48))
                               ' A field picked moves by 41 with Shift, else by 1; a column header
                               ' moves its whole column.
