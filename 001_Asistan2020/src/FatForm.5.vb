@@ -79,11 +79,14 @@ Partial Class FatForm
             FileOpen(1, My.Application.Info.DirectoryPath & "\Fatura.tpl", OpenMode.Input)
             ' Only the first line of the file is read. The whole layout has to be stored on that
             ' single line, and any further lines are ignored.
-            satirM = LineInput(1)
-            ' The file is closed before any field is parsed. A malformed value below then throws
-            ' with file number 1 already released, so a later open of the same number is not
-            ' blocked.
-            FileClose(1)
+            ' The file is closed before any field is parsed, and also when the read throws (an
+            ' empty file). A malformed value below then throws with file number 1 already
+            ' released, so a later open of the same number is not blocked.
+            Try
+                satirM = LineInput(1)
+            Finally
+                FileClose(1)
+            End Try
             ' Fields are separated by "¦". Label n owns the eight fields starting at 8*n, in this
             ' order: visible flag, font family, font size, one field not read here, FontStyle,
             ' ARGB colour, Top, Left. Custom header texts follow after the last label's block.

@@ -480,8 +480,8 @@ Partial Public Class FatForm
         _FatLbl_47.Top = 156
 
         ' On A5, labels 48 to 51 and 58 to 63 start hidden but still get a position. If an Ek
-        ' handler shows one later, it appears at the Top set here. For 58 to 63 that is 442, 464
-        ' and 486, the same Tops as A4.
+        ' handler shows one later, it appears at the Top set here: 58 to 63 in three rows under
+        ' the footnotes, inside the A5 page.
         _FatLbl_48.Visible = False
         _FatLbl_48.Left = 226
         _FatLbl_48.Top = 159
@@ -500,20 +500,20 @@ Partial Public Class FatForm
 
         _FatLbl_52.Visible = True
         _FatLbl_52.Left = 226
-        _FatLbl_52.Top = 178
+        _FatLbl_52.Top = 200
 
         _FatLbl_53.Visible = True
         _FatLbl_53.Left = 281
-        _FatLbl_53.Top = 178
+        _FatLbl_53.Top = 200
 
         ' --- Genel Toplam
         _FatLbl_54.Visible = True
         _FatLbl_54.Left = 281
-        _FatLbl_54.Top = 200
+        _FatLbl_54.Top = 222
 
         _FatLbl_55.Visible = True
         _FatLbl_55.Left = 8 'EkTop
-        _FatLbl_55.Top = 222
+        _FatLbl_55.Top = 266
 
         _FatLbl_56.Visible = True
         _FatLbl_56.Left = 8 'YazıCi
@@ -525,30 +525,29 @@ Partial Public Class FatForm
 
         _FatLbl_58.Visible = False
         _FatLbl_58.Left = 8 'YazıEki
-        _FatLbl_58.Top = 442
+        _FatLbl_58.Top = 200
 
         _FatLbl_59.Visible = False
         _FatLbl_59.Left = 118
-        _FatLbl_59.Top = 442
+        _FatLbl_59.Top = 200
 
         _FatLbl_60.Visible = False
         _FatLbl_60.Left = 8 'YazıEki
-        _FatLbl_60.Top = 464
+        _FatLbl_60.Top = 222
 
         _FatLbl_61.Visible = False
         _FatLbl_61.Left = 118
-        _FatLbl_61.Top = 464
+        _FatLbl_61.Top = 222
 
         _FatLbl_62.Visible = False
         _FatLbl_62.Left = 8 'YazıEki
-        _FatLbl_62.Top = 486
+        _FatLbl_62.Top = 244
 
         _FatLbl_63.Visible = False
         _FatLbl_63.Left = 118
-        _FatLbl_63.Top = 486
+        _FatLbl_63.Top = 244
 
-        ' 64 and 65 get the same Left and Top as 52 and 53 (226 and 281, Top 178), so with both
-        ' pairs visible they sit on the same spot.
+        ' The accommodation tax comes under the total as on A4, the first VAT rate under it.
         _FatLbl_64.Visible = True
         _FatLbl_64.Left = 226
         _FatLbl_64.Top = 178

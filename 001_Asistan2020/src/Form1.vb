@@ -288,6 +288,7 @@ _X_:                        Next Fr0
         F1LAdapter.SelectCommand = F1ICmd
         RPData = New DataSet("kimlik")
         F1LAdapter.Fill(RPData)
+        F1Conn.Close()
         ' The previous report definition is dropped before the new path is loaded.
         ReportViewer1.Reset()
         ReportViewer1.LocalReport.Dispose()

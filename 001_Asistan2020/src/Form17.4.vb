@@ -247,63 +247,65 @@ Partial Class Form17
 
             FileOpen(1, "D:\Kimlik2017\Data\Kimlik2017SifirDataBase\IlIlce.zip", Microsoft.VisualBasic.OpenMode.Input)
 
-            Do While Not EOF(1)
+            Try
+                Do While Not EOF(1)
 
-                F17FIOkuStr = LineInput(1)
+                    F17FIOkuStr = LineInput(1)
 
-                ' Only the first 7 characters are compared, so text after the header is tolerated.
-                ' Padding keeps short lines from matching by accident.
-                If Strings.Left((F17FIOkuStr & Space(7)), 7) = "[İller]" Then
+                    ' Only the first 7 characters are compared, so text after the header is tolerated.
+                    ' Padding keeps short lines from matching by accident.
+                    If Strings.Left((F17FIOkuStr & Space(7)), 7) = "[İller]" Then
 
-                    ' Both tables are emptied when the [İller] header is read, so districts depend
-                    ' on the [İlceler] section following it.
-                    a2017Command.CommandText = "DELETE * FROM iller"
-                    a2017Command.ExecuteNonQuery()
-
-                    a2017Command.CommandText = "DELETE * FROM ilceler"
-                    a2017Command.ExecuteNonQuery()
-
-                    F17FIThw = 1
-                    F17FIRowDat = Nothing
-
-                ElseIf Strings.Left((F17FIOkuStr & Space(9)), 9) = "[İlceler]" Then
-
-                    F17FIThw = 2
-                    F17FIRowDat = Nothing
-
-                Else
-
-                    If F17FIThw = 1 Then
-
-                        ' A province line has the form code|name. The code goes through CShort, so
-                        ' it must be numeric and within -32768..32767 or the import throws.
-                        F17FIRowDat = Split(F17FIOkuStr, "|", , CompareMethod.Text)
-
-                        a2017Command.CommandText = "INSERT INTO iller (ilkodu, iladi) VALUES (" & CShort(F17FIRowDat(0)) & ", ?)"
-                        ' The command is reused for every row, so stale parameters must be cleared
-                        ' or the positional ? would bind the wrong value.
-                        a2017Command.Parameters.Clear()
-                        a2017Command.Parameters.AddWithValue("@iladi", F17FIRowDat(1))
+                        ' Both tables are emptied when the [İller] header is read, so districts depend
+                        ' on the [İlceler] section following it.
+                        a2017Command.CommandText = "DELETE * FROM iller"
                         a2017Command.ExecuteNonQuery()
 
-                    ElseIf F17FIThw = 2 Then
-
-                        ' A district line has province code first, then district code. For
-                        ' example, 34|7|Name stores ilcekodu 7 and ilkodu 34.
-                        F17FIRowDat = Split(F17FIOkuStr, "|", , CompareMethod.Text)
-
-                        a2017Command.CommandText = "INSERT INTO ilceler (ilcekodu, ilkodu, ilceadi) VALUES (" & CShort(F17FIRowDat(1)) & ", " & CShort(F17FIRowDat(0)) & ", ?)"
-                        a2017Command.Parameters.Clear()
-                        a2017Command.Parameters.AddWithValue("@ilceadi", F17FIRowDat(2))
+                        a2017Command.CommandText = "DELETE * FROM ilceler"
                         a2017Command.ExecuteNonQuery()
+
+                        F17FIThw = 1
+                        F17FIRowDat = Nothing
+
+                    ElseIf Strings.Left((F17FIOkuStr & Space(9)), 9) = "[İlceler]" Then
+
+                        F17FIThw = 2
+                        F17FIRowDat = Nothing
+
+                    Else
+
+                        If F17FIThw = 1 Then
+
+                            ' A province line has the form code|name. The code goes through CShort, so
+                            ' it must be numeric and within -32768..32767 or the import throws.
+                            F17FIRowDat = Split(F17FIOkuStr, "|", , CompareMethod.Text)
+
+                            a2017Command.CommandText = "INSERT INTO iller (ilkodu, iladi) VALUES (" & CShort(F17FIRowDat(0)) & ", ?)"
+                            ' The command is reused for every row, so stale parameters must be cleared
+                            ' or the positional ? would bind the wrong value.
+                            a2017Command.Parameters.Clear()
+                            a2017Command.Parameters.AddWithValue("@iladi", F17FIRowDat(1))
+                            a2017Command.ExecuteNonQuery()
+
+                        ElseIf F17FIThw = 2 Then
+
+                            ' A district line has province code first, then district code. For
+                            ' example, 34|7|Name stores ilcekodu 7 and ilkodu 34.
+                            F17FIRowDat = Split(F17FIOkuStr, "|", , CompareMethod.Text)
+
+                            a2017Command.CommandText = "INSERT INTO ilceler (ilcekodu, ilkodu, ilceadi) VALUES (" & CShort(F17FIRowDat(1)) & ", " & CShort(F17FIRowDat(0)) & ", ?)"
+                            a2017Command.Parameters.Clear()
+                            a2017Command.Parameters.AddWithValue("@ilceadi", F17FIRowDat(2))
+                            a2017Command.ExecuteNonQuery()
+
+                        End If
 
                     End If
 
-                End If
-
-            Loop
-
-            FileClose(1)
+                Loop
+            Finally
+                FileClose(1)
+            End Try
 
         End Using
 
@@ -314,17 +316,18 @@ Partial Class Form17
     Private Sub TxtAnBilSif_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtAnBilSif.TextChanged
         BtnGenKay.Enabled = True
     End Sub
-    Private Sub TxtRouterPort_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TxtRadLogFoldPath.KeyPress
-        ' On TxtRadLogFoldPath, only backspace (8) and digits 48–57 pass. Setting Chr(0) together
-        ' with Handled suppresses the key.
+    Private Sub TxtRouterPort_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+        ' A port number's filter: only backspace (8) and digits 48–57 pass. Setting Chr(0)
+        ' together with Handled suppresses the key. The path boxes take any text, so no box of
+        ' this form has it.
         If (Asc(e.KeyChar) <> 8) And ((Asc(e.KeyChar) < 48) Or (Asc(e.KeyChar) > 57)) Then
             e.KeyChar = Chr(0)
             e.Handled = True
         End If
     End Sub
-    Private Sub TxtRouterIp_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TxtRadCliPath.KeyPress
-        ' On TxtRadCliPath, backspace, '.' (46) and digits pass. 47 ('/') lies between them and is
-        ' excluded explicitly.
+    Private Sub TxtRouterIp_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+        ' An IP address's filter: backspace, '.' (46) and digits pass. 47 ('/') lies between them
+        ' and is excluded explicitly. No box of this form has it either.
         If (Asc(e.KeyChar) <> 8) And ((Asc(e.KeyChar) < 46) Or (Asc(e.KeyChar) = 47) Or (Asc(e.KeyChar) > 57)) Then
             e.KeyChar = Chr(0)
             e.Handled = True

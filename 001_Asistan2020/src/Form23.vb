@@ -510,7 +510,7 @@ Partial Class Form23
         If UBound(F23GKDVDiz, 2) > 1 Then F23GFatFrmAry(49, 8) = Format(F23GKDVDiz(1, 2), "Standard")
         If UBound(F23GKDVDiz, 2) > 0 Then F23GFatFrmAry(50, 8) = "KDV % " & F23GKDVDiz(0, 1)
         If UBound(F23GKDVDiz, 2) > 0 Then F23GFatFrmAry(51, 8) = Format(F23GKDVDiz(1, 1), "Standard")
-        F23GFatFrmAry(52, 8) = F23GKDVDiz(0, 0)
+        F23GFatFrmAry(52, 8) = "KDV % " & F23GKDVDiz(0, 0)
         F23GFatFrmAry(53, 8) = Format(F23GKDVDiz(1, 0), "Standard")
         F23GFatFrmAry(54, 8) = Format(CDbl(F23GFatDizi(F23GFatSr + 4 + UBound(F23GKDVDiz, 2), 4)), "Standard")
         F23GFatFrmAry(55, 8) = Yazi
@@ -682,7 +682,7 @@ Partial Class Form23
         F23GTmpSw = 999
     End Sub
 
-    Private Sub F23FFatGir(ByVal F23LAcnNo As Integer)
+    Private Function F23FFatGir(ByVal F23LAcnNo As Integer) As Boolean
 
         Dim cmd As OleDbCommand
         System.Windows.Forms.Cursor.Current = Windows.Forms.Cursors.WaitCursor
@@ -724,11 +724,12 @@ Partial Class Form23
                 transaction.Rollback()
                 System.Windows.Forms.Cursor.Current = Windows.Forms.Cursors.Default
                 MsgBox("Bu İşlem Sırasında Bir Hata Oluştu", , "Error")
-                Exit Sub
+                Return False
             End Try
         End Using
         System.Windows.Forms.Cursor.Current = Windows.Forms.Cursors.Default
-    End Sub
+        Return True
+    End Function
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnMusKay.Click
 
@@ -743,8 +744,7 @@ Partial Class Form23
             ' which selects the new-row branch. With duplicate codes, the first match is used.
             F23Lmusid = Convert.ToInt32(bknc.ExecuteScalar)
         End Using
-        F23FFatGir(F23Lmusid)
-        MsgBox("Müşteri Bilgileri Kaydedildi...")
+        If F23FFatGir(F23Lmusid) Then MsgBox("Müşteri Bilgileri Kaydedildi...")
 
     End Sub
 

@@ -42,8 +42,8 @@ Partial Friend Class Form5
             Dim GSrNo As String = InputBox("Lütfen Sıra Numarasını Giriniz ...", "Saat Sıra No")
             If IsNumeric(Trim(GSrNo)) Then
                 ' 999 is kept as the end slot for displaced cities, so only lower numbers are
-                ' accepted; values beyond the Short range make CShort throw.
-                If CShort(GSrNo) < 999 Then
+                ' accepted (compared as a Double, so a larger number is refused, not overflowed).
+                If CDbl(GSrNo) < 999 Then
                     Using SqlVeriOkumaBaglanti As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & GloAppPath & "\A2020A.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD")
                         SqlVeriOkumaBaglanti.Open()
                         ' The city holding this position is moved to 999 first, then the clicked

@@ -68,9 +68,8 @@ Friend Class Form6
 					Exit For
 				End If
 			Next 
-		End If
-		' Kayıt Sonrası İşlem
-		If RrActSw = 17 Then
+		ElseIf RrActSw = 17 Then
+			' Kayıt Sonrası İşlem (an ElseIf: the loop above can leave its index at 17)
 			Application.DoEvents()
 			F6FEkrTmz()
 			Application.DoEvents()
@@ -149,8 +148,9 @@ Friend Class Form6
 
             Do While F6DaRe.Read()
                 ' tarih is split by position: characters 1–4 are the year, 6–7 the month and 9–10
-                ' the day. It is shown as a local date, or as s_DateLitr when empty.
-                GrdNotList.Rows.Add(F6DaRe("odano"), F6DaRe("kime"), F6DaRe("kimden"), IIf(F6DaRe("tarih") = "", s_DateLitr, CStr(DateSerial(Strings.Left(F6DaRe("tarih"), 4), Mid(F6DaRe("tarih"), 6, 2), Strings.Right(F6DaRe("tarih"), 2)))), F6DaRe("saat"), F6DaRe("birakilannot"), F6DaRe("notno"))
+                ' the day. It is shown as a local date, or as s_DateLitr when empty (If, unlike
+                ' IIf, then leaves the date unbuilt).
+                GrdNotList.Rows.Add(F6DaRe("odano"), F6DaRe("kime"), F6DaRe("kimden"), If(F6DaRe("tarih") = "", s_DateLitr, CStr(DateSerial(Strings.Left(F6DaRe("tarih"), 4), Mid(F6DaRe("tarih"), 6, 2), Strings.Right(F6DaRe("tarih"), 2)))), F6DaRe("saat"), F6DaRe("birakilannot"), F6DaRe("notno"))
             Loop
 
             F6DaRe.Close()

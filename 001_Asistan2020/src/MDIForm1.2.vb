@@ -35,11 +35,11 @@ Partial Friend Class MDIForm1
 
         'start kontrollerine temel yonerge
         x = 0
-        ' Probes the short-date pattern with fixed dates. 22 Nov 1998 gives 10 characters under
-        ' dd/MM/yyyy or yyyy/MM/dd, so a shorter result means the day, month or year is not
-        ' padded.
-        s_var = CDate("11/22/1998").ToString("d")
-        a_var = CDate("09/06/2012").ToString("d")
+        ' Probes the short-date pattern with fixed dates (date literals, so no culture parses
+        ' them). 22 Nov 1998 gives 10 characters under dd/MM/yyyy or yyyy/MM/dd, so a shorter
+        ' result means the day, month or year is not padded.
+        s_var = #11/22/1998#.ToString("d")
+        a_var = #9/6/2012#.ToString("d")
         ' 6 Sep 2012 must match the 1998 date in length, so an unpadded day or month raises x. A
         ' missing "9" means the month is not shown as a number.
         If s_var.Length <> a_var.Length Then x += 1

@@ -78,31 +78,38 @@ Partial Friend Class MDIForm1
             Baglanti.Open()
 
             Dim x_Command As New OleDbCommand("", Baglanti)
+            ' One transaction, committed after the last line; a line that fails leaves both tables
+            ' as they were, and the file is closed either way.
+            x_Command.Transaction = Baglanti.BeginTransaction
             req = 0
             FileOpen(1, My.Application.Info.DirectoryPath + "\Temp\Pt3L2U8.tmp", OpenMode.Input)
-            While Not EOF(1)
-                p1 = LineInput(1)
-                If Strings.Left(p1 + Space(7), 7) = "[İller]" Then
-                    x_Command.CommandText = "DELETE * FROM iller" : x_Command.ExecuteNonQuery()
-                    x_Command.CommandText = "DELETE * FROM ilceler" : x_Command.ExecuteNonQuery()
-                    req = 1 : Yer = Nothing
-                ElseIf Strings.Left(p1 + Space(9), 9) = "[İlceler]" Then
-                    req = 2 : Yer = Nothing
-                ElseIf req = 1 Then
-                    Yer = Split(p1, "|", -1, CompareMethod.Text)
-                    x_Command.CommandText = "INSERT INTO iller (ilkodu, iladi) VALUES (" & CStr(CShort(Yer(0))) & ", ?)"
-                    x_Command.Parameters.AddWithValue("@iladi", Yer(1))
-                    x_Command.ExecuteNonQuery()
-                    x_Command.Parameters.Clear()
-                ElseIf req = 2 Then
-                    Yer = Split(p1, "|", -1, CompareMethod.Text)
-                    x_Command.CommandText = "INSERT INTO ilceler (ilcekodu, ilkodu, ilceadi) VALUES (" & CStr(CShort(Yer(1))) & ", " & CStr(CShort(Yer(0))) & ", ?)"
-                    x_Command.Parameters.AddWithValue("@ilceadi", Yer(2))
-                    x_Command.ExecuteNonQuery()
-                    x_Command.Parameters.Clear()
-                End If
-            End While
-            FileClose(1)
+            Try
+                While Not EOF(1)
+                    p1 = LineInput(1)
+                    If Strings.Left(p1 + Space(7), 7) = "[İller]" Then
+                        x_Command.CommandText = "DELETE * FROM iller" : x_Command.ExecuteNonQuery()
+                        x_Command.CommandText = "DELETE * FROM ilceler" : x_Command.ExecuteNonQuery()
+                        req = 1 : Yer = Nothing
+                    ElseIf Strings.Left(p1 + Space(9), 9) = "[İlceler]" Then
+                        req = 2 : Yer = Nothing
+                    ElseIf req = 1 Then
+                        Yer = Split(p1, "|", -1, CompareMethod.Text)
+                        x_Command.CommandText = "INSERT INTO iller (ilkodu, iladi) VALUES (" & CStr(CShort(Yer(0))) & ", ?)"
+                        x_Command.Parameters.AddWithValue("@iladi", Yer(1))
+                        x_Command.ExecuteNonQuery()
+                        x_Command.Parameters.Clear()
+                    ElseIf req = 2 Then
+                        Yer = Split(p1, "|", -1, CompareMethod.Text)
+                        x_Command.CommandText = "INSERT INTO ilceler (ilcekodu, ilkodu, ilceadi) VALUES (" & CStr(CShort(Yer(1))) & ", " & CStr(CShort(Yer(0))) & ", ?)"
+                        x_Command.Parameters.AddWithValue("@ilceadi", Yer(2))
+                        x_Command.ExecuteNonQuery()
+                        x_Command.Parameters.Clear()
+                    End If
+                End While
+                x_Command.Transaction.Commit()
+            Finally
+                FileClose(1)
+            End Try
         End Using
         Me.Text = " Asistan Ön Büro 2020"
         If Dir(My.Application.Info.DirectoryPath + "\Temp\Pt3L2U8.tmp", FileAttribute.Normal) <> "" Then Kill(My.Application.Info.DirectoryPath + "\Temp\Pt3L2U8.tmp")

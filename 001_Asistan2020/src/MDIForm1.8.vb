@@ -55,10 +55,12 @@ Partial Friend Class MDIForm1
                 daF1.Fill(dtF1)
                 If dtF1.Rows.Count > 0 Then
                     For a = 0 To dtF1.Rows.Count - 1
-                        ' The key joins the three values with no separator. The ORDER BY joins the
-                        ' same columns, so equal keys come out next to each other.
-                        If F1KayitId <> dtF1.Rows(a).Item("TCKimlikNo") & dtF1.Rows(a).Item("MusAdi") & dtF1.Rows(a).Item("Soyadi") Then
-                            F1KayitId = dtF1.Rows(a).Item("TCKimlikNo") & dtF1.Rows(a).Item("MusAdi") & dtF1.Rows(a).Item("Soyadi")
+                        ' The key joins the three values with a tab between them, so "Ali Can" and
+                        ' "Alic An" differ. The ORDER BY joins the same columns without tabs, so
+                        ' equal keys come out next to each other, unless such another guest's rows
+                        ' fall between them; those are then kept.
+                        If F1KayitId <> dtF1.Rows(a).Item("TCKimlikNo") & vbTab & dtF1.Rows(a).Item("MusAdi") & vbTab & dtF1.Rows(a).Item("Soyadi") Then
+                            F1KayitId = dtF1.Rows(a).Item("TCKimlikNo") & vbTab & dtF1.Rows(a).Item("MusAdi") & vbTab & dtF1.Rows(a).Item("Soyadi")
                             F1FotoGrNo = dtF1.Rows(a).Item("FotoGrupNo")
                         Else
                             ' Within a group, the first later row with a nonzero FotoGrupNo is
@@ -87,8 +89,8 @@ Partial Friend Class MDIForm1
                 daF1.Fill(dtF1)
                 If dtF1.Rows.Count > 0 Then
                     For b = 0 To dtF1.Rows.Count - 1
-                        If F1KayitId <> dtF1.Rows(b).Item("TCKimlikNo") & dtF1.Rows(b).Item("MusAdi") & dtF1.Rows(b).Item("Soyadi") & dtF1.Rows(b).Item("GelisTarihi").ToString Then
-                            F1KayitId = dtF1.Rows(b).Item("TCKimlikNo") & dtF1.Rows(b).Item("MusAdi") & dtF1.Rows(b).Item("Soyadi") & dtF1.Rows(b).Item("GelisTarihi").ToString
+                        If F1KayitId <> dtF1.Rows(b).Item("TCKimlikNo") & vbTab & dtF1.Rows(b).Item("MusAdi") & vbTab & dtF1.Rows(b).Item("Soyadi") & dtF1.Rows(b).Item("GelisTarihi").ToString Then
+                            F1KayitId = dtF1.Rows(b).Item("TCKimlikNo") & vbTab & dtF1.Rows(b).Item("MusAdi") & vbTab & dtF1.Rows(b).Item("Soyadi") & dtF1.Rows(b).Item("GelisTarihi").ToString
                             F1FotoGrNo = dtF1.Rows(b).Item("FotoGrupNo")
                         Else
                             If F1FotoGrNo = 0 And dtF1.Rows(b).Item("FotoGrupNo") > 0 Then

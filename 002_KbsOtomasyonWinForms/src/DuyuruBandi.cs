@@ -82,6 +82,13 @@ internal sealed class DuyuruBandi : Panel
         Visible = false;
     }
 
+    protected override void Dispose(bool disposing)
+    {
+        // The timer and fonts go with the band (a form closed while text scrolls).
+        if (disposing) { _kayanTimer.Dispose(); _bandFont.Dispose(); _linkFont.Dispose(); }
+        base.Dispose(disposing);
+    }
+
     private void LinkiAc()
     {
         if (string.IsNullOrEmpty(_linkUrl)) return;

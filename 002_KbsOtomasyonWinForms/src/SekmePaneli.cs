@@ -19,6 +19,7 @@ public class SekmePaneli : Panel
     private EFaturaYuzerPanel? _yuzerPanel;   // "Yüzer Panel" modeli: faturalandırma Access tarafında işletilir
     private CheckBox _headerCheckBox = null!; // yalnızca sol Sec sütunu başlığında görünür
     private Label _lblGecmisUyari = null!; // ayrılış tarihi geçmiş kayıt uyarı şeridi
+    private Font? _durumFontu;             // Durum sütununun kalın yazısı; her yenilemede yeniden kullanılır
 
     private const string COL_SEC = "Sec";
     private const string COL_TUR = "Tur";
@@ -418,7 +419,7 @@ public class SekmePaneli : Panel
             {
                 Name = COL_DURUM, HeaderText = COL_DURUM, ReadOnly = true, FillWeight = 220,
                 AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill,
-                DefaultCellStyle = new DataGridViewCellStyle { WrapMode = DataGridViewTriState.True, Font = new Font(this.Font, FontStyle.Bold) }
+                DefaultCellStyle = new DataGridViewCellStyle { WrapMode = DataGridViewTriState.True, Font = _durumFontu ??= new Font(this.Font, FontStyle.Bold) }
             };
             _grid.Columns.Add(durCol);
         }
@@ -897,6 +898,7 @@ public class SekmePaneli : Panel
 
             if (cikisListe.Count > 0)
             {
+                int oncekiSayim = basari + hata;
                 try
                 {
                     // All check-outs go in one batch call. The results are then matched back by
@@ -929,9 +931,9 @@ public class SekmePaneli : Panel
                 }
                 catch (Exception exRow)
                 {
-                    // If the batch call throws, every check-out in it counts as failed; records
-                    // already passed to CikisIslemiTamamla before the throw are counted again.
-                    hata += cikisListe.Count;
+                    // If the batch call or a database update throws, the check-outs not yet
+                    // counted count as failed; those counted before the throw stay as they are.
+                    hata += cikisListe.Count - (basari + hata - oncekiSayim);
                     _anaForm.Log($"  ✗ Toplu çıkış beklenmedik hata: {exRow.Message}");
                 }
             }

@@ -97,6 +97,18 @@ Public Class OutsideTests
                    End Sub)
     End Sub
 
+    ' A line that doesn't convert stops the update and leaves the tariffs as they were.
+    <Fact>
+    Public Sub TariffUpdateWithABadLineKeepsTheOldTariffs()
+        WithServer({"/update/updtarif.asp", "UPDATE TARİHİ : 01.02.2024" & vbCrLf & "[AREAS]" & vbCrLf & "2;3;Ankara;0312;1;4" & vbCrLf & "iki;3;Bursa;0224;1;4" & vbCrLf},
+                   Sub(Main)
+                       Scalar("INSERT INTO areas (tarifgrupno, argrupno, areaname, areacode, fygrupno, koduzn) VALUES (1, 1, 'Eski', '0212', 1, 4)")
+                       Main.MnuUpdTarif.PerformClick()
+                       Assert.StartsWith("Error|Error # ", LastMessage())
+                       Assert.Equal("Eski", Table("SELECT areaname FROM areas"))
+                   End Sub)
+    End Sub
+
     <Fact>
     Public Sub FailedDownloadsSayTheConnectionFailed()
         WithServer({}, Sub(Main)

@@ -88,9 +88,15 @@ Public Class RoomRackTests
                Forms.Form2.MnuNotYeni.PerformClick()
                Assert.Equal("102", Forms.Form6.n_OdaNo.Text)
                OpenLicenceGate()
+               ' 17 newer notes put the room's own at row 17 of the list; one note has no date.
+               For i = 1 To 17
+                   Scalar("INSERT INTO notlar (odano, tarih, saat, birakilannot) VALUES ('101', '2099-01-01', '09:00', 'Eski')")
+               Next
+               Scalar("INSERT INTO notlar (odano, tarih, saat, birakilannot) VALUES ('101', '', '', 'Tarihsiz')")
                Forms.Form6.n_notlar.Text = "Havlu istendi"
                Forms.Form6.Command1.PerformClick()
                Assert.Equal("102", Scalar("SELECT odano FROM notlar WHERE birakilannot = 'Havlu istendi'"))
+               Assert.Equal({"Havlu istendi", s_DateLitr}, {Forms.Form6.GrdNotList.Item(5, 17).Value, Forms.Form6.GrdNotList.Item(3, 18).Value})
 
                Forms.Form2.Activate()
                Forms.Form2.MnuNotSon.PerformClick()

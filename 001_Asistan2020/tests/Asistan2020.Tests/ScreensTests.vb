@@ -421,7 +421,7 @@ Public Class ScreensTests
                           End Sub)
                    Dim Sayfa = Bas(f)
                    Dim Alan = CType(GetType(Form23).GetField("F23GFatFrmAry", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), String(,))
-                   Assert.Equal({"İkiYüz Doksan Dokuz  TL ", "299.00", "267.35", "KDV % 18", "8.85", "8", "17.46", "5.34"},
+                   Assert.Equal({"İkiYüz Doksan Dokuz  TL ", "299.00", "267.35", "KDV % 18", "8.85", "KDV % 8", "17.46", "5.34"},
                                 {Alan(55, 8), Alan(54, 8), Alan(47, 8), Alan(50, 8), Alan(51, 8), Alan(52, 8), Alan(53, 8), Alan(65, 8)})
                    ' A4: the grand total ends at x 562 on line 922, the first item starts at 16, 292;
                    ' field 52 (the first VAT rate) was hidden in the layout.
@@ -487,6 +487,9 @@ Public Class ScreensTests
                               ' Half the A4 page, with every field at least partly inside the window.
                               Assert.Equal(New Size(414, 584), ff.Size)
                               Assert.Empty(ff.Controls.OfType(Of Label)().Where(Function(x) x.Visible AndAlso Not ff.ClientRectangle.IntersectsWith(x.Bounds)).Select(Function(x) x.Name))
+                              ' Cancel in the printer dialog prints nothing (here, with no printer, Print would throw).
+                              Yanitla(Function(x) x.GetType().Name = "DialogForm", Sub(x) x.DialogResult = DialogResult.Cancel)
+                              ff.Command1.PerformClick()
                               Yer.Add(L(ff._FatLbl_54) & " " & L(ff._FatLbl_48))
                               ' A field picked moves by 41 with Shift, else by 1; a column header
                               ' moves its whole column.
@@ -505,6 +508,14 @@ Public Class ScreensTests
                               Yer.Add(L(ff._FatLbl_54) & " " & L(ff._FatLbl_07) & " " & L(ff._FatLbl_01))
                               ff.FtMnuA5Def.PerformClick()
                               Yer.Add(L(ff._FatLbl_54) & " " & L(ff._FatLbl_48) & " " & L(ff._FatLbl_01))
+                              ' With the six text lines shown too, no two fields share a place and
+                              ' all lie on A5 across (8.27 x 5.83 in), at half scale.
+                              For Each m In {ff.FtItemEkTxtI, ff.FtItemEkTxtII, ff.FtItemEkTxtIII, ff.FtItemEkTxtIV, ff.FtItemEkTxtV, ff.FtItemEkTxtVI}
+                                  m.PerformClick()
+                              Next
+                              Dim Gorunen = ff.Controls.OfType(Of Label)().Where(Function(x) x.Visible AndAlso x.Name.StartsWith("_FatLbl_"))
+                              Assert.Empty(Gorunen.GroupBy(Function(x) x.Location).Where(Function(g) g.Count() > 1).Select(Function(g) String.Join("=", g.Select(Function(x) x.Name))))
+                              Assert.Empty(Gorunen.Where(Function(x) x.Bottom > 291 OrElse x.Left > 413).Select(Function(x) x.Name))
                           End Sub, False)
                    Dizayn(Sub(ff) Yer.Add(L(ff._FatLbl_54)))
                Finally
@@ -514,7 +525,7 @@ Public Class ScreensTests
         Assert.Equal({"281,461,True 226,395,True",
                       "322,462,True 8,145,True 281,325,True 281,351,True 8,45,False",
                       "322,462,True 8,145,True 8,45,False",
-                      "281,200,True 226,159,False 8,5,True",
+                      "281,222,True 226,159,False 8,5,True",
                       "322,462,True"}, Yer.ToArray())
         ' The test page draws the fields where they are.
         Assert.InRange(Dolu, 20, 2000)

@@ -47,6 +47,20 @@ Public Class StartupTests
            End Sub)
     End Sub
 
+    ' Day first with slashes (en-GB) is a pattern the date check accepts: the settings are read.
+    <Fact>
+    Public Sub StartUpReadsTheSettingsUnderADayFirstCulture()
+        Ui(Sub()
+               Dim Culture = Threading.Thread.CurrentThread.CurrentCulture
+               Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+               Try
+                   NewData()
+               Finally
+                   Threading.Thread.CurrentThread.CurrentCulture = Culture
+               End Try
+           End Sub)
+    End Sub
+
     <Fact>
     Public Sub LoginRefusesEmptyAndWrongEntriesAndLetsUsersInByTheirRights()
         Ui(Sub()
