@@ -57,8 +57,8 @@ Partial Friend Class MDIForm1
                     For a = 0 To dtF1.Rows.Count - 1
                         ' The key joins the three values with a tab between them, so "Ali Can" and
                         ' "Alic An" differ. The ORDER BY joins the same columns without tabs, so
-                        ' equal keys come out next to each other, unless such another guest's rows
-                        ' fall between them; those are then kept.
+                        ' equal keys come out next to each other unless rows of such a look-alike
+                        ' guest fall between them; those rows are then kept, not deleted.
                         If F1KayitId <> dtF1.Rows(a).Item("TCKimlikNo") & vbTab & dtF1.Rows(a).Item("MusAdi") & vbTab & dtF1.Rows(a).Item("Soyadi") Then
                             F1KayitId = dtF1.Rows(a).Item("TCKimlikNo") & vbTab & dtF1.Rows(a).Item("MusAdi") & vbTab & dtF1.Rows(a).Item("Soyadi")
                             F1FotoGrNo = dtF1.Rows(a).Item("FotoGrupNo")
