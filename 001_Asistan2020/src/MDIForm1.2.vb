@@ -61,8 +61,8 @@ Partial Friend Class MDIForm1
             System.Windows.Forms.Application.DoEvents()
             ' The app ends only after the new pattern is written and broadcast, so the restart
             ' reads it. If the write fails, startup carries on with the current format.
-            If SetLocaleInfo(CInt("&H800"), CInt("&H1F"), "dd/MM/yyyy") Then
-                SendMessageTimeout(CType(&HFFFF, IntPtr), CInt("&H1A"), IntPtr.Zero, IntPtr.Zero, CInt("&HA"), CInt("5000"), IntPtr.Zero)
+            If SetLocaleInfo(&H800, &H1F, "dd/MM/yyyy") Then
+                SendMessageTimeout(CType(&HFFFF, IntPtr), &H1A, IntPtr.Zero, IntPtr.Zero, &HA, 5000, IntPtr.Zero)
                 Cursor.Current = Cursors.Default
                 System.Windows.Forms.Application.DoEvents()
                 MsgBox("Bölgesel Ayarlar Düzeltildi." & vbNewLine & "Lütfen Programı Yeniden Başlatınız...")
