@@ -48,8 +48,8 @@ Partial Friend Class MDIForm1
             Cmd = New System.Data.OleDb.OleDbCommand(Chr(Q(W + 3)) & Chr(Q(W + 4)) & Chr(Q(W + 11)) & Chr(Q(W + 4)) & Chr(Q(W + 19)) & Chr(Q(W + 4)) & " FROM kimlik WHERE GelisTarihi >= ? AND GelisTarihi <= ?", MyConn)
             ' Both bounds are bound as OLE Automation date serial numbers to match GelisTarihi,
             ' and both ends are inclusive.
-            Cmd.Parameters.AddWithValue("?", CDbl(RpBasTar.ToOADate))
-            Cmd.Parameters.AddWithValue("?", CDbl(RpBitTar.ToOADate))
+            Cmd.Parameters.AddWithValue("?", RpBasTar.ToOADate)
+            Cmd.Parameters.AddWithValue("?", RpBitTar.ToOADate)
             Cmd.Transaction = CSqlT
 
             Try

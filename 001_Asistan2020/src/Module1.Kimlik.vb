@@ -25,7 +25,7 @@ Partial Friend Module Module1
                 Dim F1LCmd As New OleDbCommand(Chr(Q(W + 18)) & Chr(Q(W + 4)) & Chr(Q(W + 11)) & Chr(Q(W + 4)) & Chr(Q(W + 2)) & Chr(Q(W + 19)) & " * FROM kimlik WHERE Rezervasyon = 0 AND ((GelisTarihi >= ? AND GelisTarihi <= ?) OR (AyrilisTarihi >= ? AND AyrilisTarihi <= ?)) ORDER BY GelisTarihi ASC, OdaNo ASC", F1LConn)
                 ' Bound as OLE date numbers, as F1FKimIptal does.
                 For Each F1LTar In {RpBasTar, RpBitTar, RpBasTar, RpBitTar}
-                    F1LCmd.Parameters.AddWithValue("?", CDbl(F1LTar.ToOADate))
+                    F1LCmd.Parameters.AddWithValue("?", F1LTar.ToOADate)
                 Next
                 F1LConn.Open()
                 Dim F1LOku As OleDbDataReader = F1LCmd.ExecuteReader
