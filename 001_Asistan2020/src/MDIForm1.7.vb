@@ -1,5 +1,5 @@
 Imports System.Data.OleDb
-Imports WINHTTPLib
+Imports WinHttp
 
 Partial Friend Class MDIForm1
     Inherits System.Windows.Forms.Form
