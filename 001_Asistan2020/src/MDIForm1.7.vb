@@ -31,7 +31,7 @@ Partial Friend Class MDIForm1
         Application.DoEvents()
         If Microsoft.VisualBasic.Left(DmmMyStr, 15) = "UPDATE TARİHİ :" Then
             J = MsgBox("Phone Tracker Fiyat Tarife Güncellemeleri Bulundu..." & vbNewLine & "En Son Güncelleme Tarihi : " & Mid(DmmMyStr, 17, 10) & vbNewLine & vbNewLine & "Güncelleme İşlemini Başlatmak İstiyor musunuz ?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "Fiyat Tarifeleri Güncelleme Onay")
-            If J = 6 Then
+            If J = MsgBoxResult.Yes Then
                 F1FUpdateTarif(My.Application.Info.DirectoryPath & "\Temp\Pt3L2U8.tmp")
             End If
         End If
