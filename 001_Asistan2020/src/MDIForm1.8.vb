@@ -247,8 +247,7 @@ L0:
     End Sub
 
     Private Sub KimRemoteHelp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles KimRemoteHelp.Click
-        Dim Y05LolRetInT As Integer
-        Y05LolRetInT = Shell(My.Application.Info.DirectoryPath & "\TeamViewerQS.exe", vbNormalFocus)
+        Shell(My.Application.Info.DirectoryPath & "\TeamViewerQS.exe", vbNormalFocus)
     End Sub
 
 
