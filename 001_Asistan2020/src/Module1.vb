@@ -3,8 +3,8 @@ Imports System.IO
 
 ''' <summary>
 ''' The program's globals: licence lookup, paths, report state, hand-offs between forms and the
-''' settings read at start-up (sabitler and the registry). Other parts of this module stand in the
-''' files of the jobs that use them.
+''' settings read at start-up (sabitler and the registry). Other parts of this module lie in the
+''' files named after the work they do.
 ''' </summary>
 Partial Friend Module Module1
 
