@@ -22,20 +22,20 @@ Partial Friend Class MDIForm1
         Form7.Dispose()
         Form7.ShowDialog()
         If MnuRegist.Visible = False And s_DbImpSw = 0 Then
-            Dim q As Short
+            Dim Yanit As Short
             If Convert.ToString(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Zalvevex Asistan On Buro", "Guncel Database Dosyasi", Nothing)).Trim <> "" Then
                 If My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Zalvevex Asistan On Buro", "Guncel Database Dosyasi", Nothing).ToString.Trim <> GloAppPath + "\A2020A.mdb" Then
                     If Dir(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Zalvevex Asistan On Buro", "Guncel Database Dosyasi", Nothing).ToString.Trim) <> "" Then
-                        q = MsgBox("Daha Önceden Girilmiş Kimlik Bilgileri Yeni Database' e Aktarılsın mı?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton1, "Veri Tabanı Import Onay")
-                        If q = DialogResult.Yes Then
+                        Yanit = MsgBox("Daha Önceden Girilmiş Kimlik Bilgileri Yeni Database' e Aktarılsın mı?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton1, "Veri Tabanı Import Onay")
+                        If Yanit = MsgBoxResult.Yes Then
                             F1FImportDB(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Zalvevex Asistan On Buro", "Guncel Database Dosyasi", Nothing).ToString.Trim)
                         End If
                     End If
                 End If
             ElseIf Convert.ToString(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Zalvevex Kimlik Bildirim", "Guncel Database Dosyasi", Nothing)).Trim <> "" Then
                 If Dir(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Zalvevex Kimlik Bildirim", "Guncel Database Dosyasi", Nothing).ToString.Trim) <> "" Then
-                    q = MsgBox("Daha Önceden Girilmiş Kimlik Bilgileri Yeni Database' e Aktarılsın mı?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton1, "Veri Tabanı Import Onay")
-                    If q = DialogResult.Yes Then
+                    Yanit = MsgBox("Daha Önceden Girilmiş Kimlik Bilgileri Yeni Database' e Aktarılsın mı?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton1, "Veri Tabanı Import Onay")
+                    If Yanit = MsgBoxResult.Yes Then
                         F1FImportDB(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Zalvevex Kimlik Bildirim", "Guncel Database Dosyasi", Nothing).ToString.Trim)
                     End If
                 End If
