@@ -6,9 +6,9 @@ Partial Public Class FatForm
     Private components As System.ComponentModel.IContainer
 
     ''' <summary>
-    ''' Dim at class level makes these Private. Int16 holds only -32768 to 32767.
+    ''' Dim at class level makes it Private. Int16 holds only -32768 to 32767.
     ''' </summary>
-    Dim F1GLblIdx As Int16, F1GTmpInt As Int16
+    Dim F1GLblIdx As Int16
 
     ''' <summary>
     ''' The declared controls should not be used before this call.
