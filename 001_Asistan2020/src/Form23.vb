@@ -558,7 +558,7 @@ Partial Class Form23
 
     Private Sub F23FFytBul()
         Dim i, j As Short
-        Dim f, VfOraBdlZ, Kdvsz, Kon, KonDr As Double
+        Dim f, NetFyt, KdvTut, Kon, KdvOran As Double
         Dim sspr As String
 
         If F23GFatSr = 0 Then Exit Sub
@@ -570,61 +570,61 @@ Partial Class Form23
         F23GKDVDiz(0, 0) = -9999.99
         Do
             f = CDbl("0" & F23GFatDizi(i, 2))
-            VfOraBdlZ = CDbl("0" & F23GFatDizi(i, 2))
-            KonDr = CDbl("0" & F23GFatDizi(i, 5))
+            NetFyt = CDbl("0" & F23GFatDizi(i, 2))
+            KdvOran = CDbl("0" & F23GFatDizi(i, 5))
             If Check1.CheckState = CheckState.Checked Then
                 ' With "Vergiler Dahil" checked, the entered price is gross. Net = gross / (1 +
                 ' (VAT + accommodation tax)/100). Example: 118 at 18% and 0 gives 100.
-                VfOraBdlZ = f / (1 + ((KonDr + s_KonVer) / 100))
+                NetFyt = f / (1 + ((KdvOran + s_KonVer) / 100))
                 ' Each amount is rounded to cents by formatting with "N" and parsing back. Parsing
                 ' uses the current culture, the same one that formatted it.
-                sspr = VfOraBdlZ.ToString("N")
-                VfOraBdlZ = Convert.ToDouble("0" & sspr)
+                sspr = NetFyt.ToString("N")
+                NetFyt = Convert.ToDouble("0" & sspr)
             End If
-            Kdvsz = KonDr / 100 * VfOraBdlZ
-            sspr = Kdvsz.ToString("N")
-            Kdvsz = Convert.ToDouble("0" & sspr)
-            Kon = s_KonVer / 100 * VfOraBdlZ
+            KdvTut = KdvOran / 100 * NetFyt
+            sspr = KdvTut.ToString("N")
+            KdvTut = Convert.ToDouble("0" & sspr)
+            Kon = s_KonVer / 100 * NetFyt
             sspr = Kon.ToString("N")
             Kon = Convert.ToDouble("0" & sspr)
 
             ' Rounding each part to cents can leave the sum a cent away from the entered gross.
             ' The difference is moved onto one part so net + VAT + accommodation tax equals the
             ' gross. Example: 10 at 18% gives 8.47 + 1.52 = 9.99, so 0.01 is added.
-            If Check1.CheckState = CheckState.Checked AndAlso f <> VfOraBdlZ + Kon + Kdvsz Then
-                If Kdvsz - Kdvsz > VfOraBdlZ - VfOraBdlZ Then 'Yuvarlama Kayması Düzeltme
-                    Kdvsz = Kdvsz + (f - (VfOraBdlZ + Kdvsz + Kon))
+            If Check1.CheckState = CheckState.Checked AndAlso f <> NetFyt + Kon + KdvTut Then
+                If KdvTut - KdvTut > NetFyt - NetFyt Then 'Yuvarlama Kayması Düzeltme
+                    KdvTut = KdvTut + (f - (NetFyt + KdvTut + Kon))
                 Else
-                    VfOraBdlZ = VfOraBdlZ + (f - (VfOraBdlZ + Kdvsz + Kon))
+                    NetFyt = NetFyt + (f - (NetFyt + KdvTut + Kon))
                 End If
             End If
             ' VAT and accommodation tax are rounded per unit first, then multiplied by the
             ' quantity and rounded again.
-            Kdvsz = Kdvsz * Convert.ToInt32(F23GFatDizi(i, 1))
-            sspr = Kdvsz.ToString("N")
-            Kdvsz = Convert.ToDouble("0" & sspr)
+            KdvTut = KdvTut * Convert.ToInt32(F23GFatDizi(i, 1))
+            sspr = KdvTut.ToString("N")
+            KdvTut = Convert.ToDouble("0" & sspr)
             Kon = Kon * Convert.ToInt32(F23GFatDizi(i, 1))
             sspr = Kon.ToString("N")
             Kon = Convert.ToDouble("0" & sspr)
-            F23GFatDizi(i, 3) = Format(VfOraBdlZ, "Standard")
-            F23GFatDizi(i, 4) = Format(VfOraBdlZ * CShort(F23GFatDizi(i, 1)), "Standard")
-            F23GKDV = F23GKDV + Kdvsz
+            F23GFatDizi(i, 3) = Format(NetFyt, "Standard")
+            F23GFatDizi(i, 4) = Format(NetFyt * CShort(F23GFatDizi(i, 1)), "Standard")
+            F23GKDV = F23GKDV + KdvTut
             F23GKonVer = F23GKonVer + Kon
             F23Gtoplam = F23Gtoplam + F23GFatDizi(i, 4)
             ' Groups VAT per rate. Slot value -9999.99 marks the single empty column made by the
             ' ReDim. j = 9999 signals a match, and otherwise a new column is appended.
             For j = 0 To UBound(F23GKDVDiz, 2)
-                If F23GKDVDiz(0, j) = KonDr Or F23GKDVDiz(0, j) = -9999.99 Then
-                    F23GKDVDiz(0, j) = KonDr
-                    F23GKDVDiz(1, j) = F23GKDVDiz(1, j) + Kdvsz
+                If F23GKDVDiz(0, j) = KdvOran Or F23GKDVDiz(0, j) = -9999.99 Then
+                    F23GKDVDiz(0, j) = KdvOran
+                    F23GKDVDiz(1, j) = F23GKDVDiz(1, j) + KdvTut
                     j = 9999
                     Exit For
                 End If
             Next
             If j <> 9999 Then
                 ReDim Preserve F23GKDVDiz(1, UBound(F23GKDVDiz, 2) + 1)
-                F23GKDVDiz(0, UBound(F23GKDVDiz, 2)) = KonDr
-                F23GKDVDiz(1, UBound(F23GKDVDiz, 2)) = Kdvsz
+                F23GKDVDiz(0, UBound(F23GKDVDiz, 2)) = KdvOran
+                F23GKDVDiz(1, UBound(F23GKDVDiz, 2)) = KdvTut
             End If
             i = i + 1
         Loop Until i >= F23GFatSr
