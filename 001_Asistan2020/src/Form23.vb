@@ -731,7 +731,7 @@ Partial Class Form23
         Return True
     End Function
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnMusKay.Click
+    Private Sub BtnMusKay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnMusKay.Click
 
         Dim F23Lmusid As Integer
 
