@@ -105,9 +105,9 @@ Partial Friend Class Form17
                        "Silme işlemini onaylıyormusunuz ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or _
                        MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, "Oda İptal Onay")
 
-		' 6 is the Yes result; DefaultButton2 makes No the default, so pressing Enter alone does
+		' DefaultButton2 makes No the default, so pressing Enter alone does
 		' not delete.
-		If Yanit = 6 Then
+		If Yanit = vbYes Then
 			F17FOdaGir((2))
 		End If
 
@@ -205,7 +205,7 @@ Partial Friend Class Form17
 		Else
 			Yanit = MsgBox(OdaTipGrd(0, OdaTipGrd.CurrentCell.RowIndex).Value & " İsimli Oda Tipi" & Chr(13) & "SİLİNECEKTİR." & Chr(13) & Chr(13) & "Silme işlemini onaylıyormusunuz ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, "Oda Tipi İptal Onay")
 
-			If Yanit = 6 Then
+			If Yanit = vbYes Then
 				'Odatipi Silinecektir. İçin
 				F17FOdaTipGir((1))
 			End If
