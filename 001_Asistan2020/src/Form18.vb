@@ -22,8 +22,7 @@ Partial Friend Class Form18
 	End Sub
 
 	Private Sub BtnSil_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnSil.Click
-		' 4 + 48 + 256 gives Yes/No buttons, an exclamation icon and No as the default button.
-		If MsgBox(Trim(k_Adi.Text) & " " & Trim(k_Soyadi.Text) & vbCrLf & vbCrLf & "İsimli Misafire Ait Kayıt SİLİNECEKTİR." & vbCrLf & vbCrLf & "Silme işlemini onaylıyormusunuz ?", 4 + 48 + 256, "İptal Onay") = MsgBoxResult.Yes Then
+		If MsgBox(Trim(k_Adi.Text) & " " & Trim(k_Soyadi.Text) & vbCrLf & vbCrLf & "İsimli Misafire Ait Kayıt SİLİNECEKTİR." & vbCrLf & vbCrLf & "Silme işlemini onaylıyormusunuz ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Exclamation Or MsgBoxStyle.DefaultButton2, "İptal Onay") = MsgBoxResult.Yes Then
 			If F18FKimGir(2) = False Then Return
 			F18FEkrTmz()
 			F18FGrRfrs()
@@ -183,7 +182,7 @@ Partial Friend Class Form18
 			Catch ex As Exception
 				F18TrnStr.Rollback()
 				System.Windows.Forms.Cursor.Current = Cursors.Default
-				MsgBox("Bu İşlem Sırasında Bir Hata Oluştu", 0 + 0, "Error")
+				MsgBox("Bu İşlem Sırasında Bir Hata Oluştu", MsgBoxStyle.OkOnly, "Error")
 				Return False
 			End Try
 		End Using
