@@ -35,7 +35,7 @@ Public Class Form19
             Me.BeginInvoke(New Action(Of String)(Sub(GelDat) TextBox1.Text = TextBox1.Text & GelDat), GloSockGelDat)
             ' The bytes are already decoded into GloSockGelDat, so the next receive can reuse the
             ' same buffer.
-            CliSock.BeginReceive(State1.buffer, 0, 1024, SocketFlags.None, New AsyncCallback(AddressOf ReceiveCallback), State1)
+            CliSock.BeginReceive(State1.buffer, 0, StateObject.BufferSize, SocketFlags.None, New AsyncCallback(AddressOf ReceiveCallback), State1)
         Catch ex As Exception
             OffLineGoster()
         End Try
@@ -54,7 +54,6 @@ Public Class Form19
         Me.Width = My.Computer.Screen.Bounds.Width - 30
         Me.Height = My.Computer.Screen.Bounds.Height - 140
         Control.CheckForIllegalCrossThreadCalls = False
-        Control.CheckForIllegalCrossThreadCalls = False
         GloSockGelDat = ""
 
         CliSock.BeginConnect(New Net.IPEndPoint(Net.IPAddress.Parse("127.0.0.1"), 1962), New AsyncCallback(AddressOf ConnectCallback), CliSock)
@@ -67,7 +66,7 @@ Public Class Form19
             Me.Text = "Telefon Görüşmeleri Monitör (On Line)"
             Dim NetHlpState As New StateObject
             NetHlpState.workSocket = CliSock
-            CliSock.BeginReceive(NetHlpState.buffer, 0, 1024, SocketFlags.None, New AsyncCallback(AddressOf ReceiveCallback), NetHlpState)
+            CliSock.BeginReceive(NetHlpState.buffer, 0, StateObject.BufferSize, SocketFlags.None, New AsyncCallback(AddressOf ReceiveCallback), NetHlpState)
         Else
             Me.Text = "Telefon Görüşmeleri Monitör (Off Line)"
         End If
