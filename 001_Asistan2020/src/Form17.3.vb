@@ -89,7 +89,7 @@ L1:
 		Dim Oda() As String
 		Dim FirstOda As Long
 		Dim LastOda As Long
-		Dim TmzGun As Long
+		Dim OdaSira As Long
 		Dim Dongu As Integer
 
 		Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -119,8 +119,8 @@ L1:
 								' are added (five entries).
 								LastOda = CLng(Trim(Oda(1))) - CLng(Trim(Oda(0)))
 								ReDim Oda(LastOda)
-								For TmzGun = 0 To LastOda
-									Oda(TmzGun) = FirstOda + TmzGun
+								For OdaSira = 0 To LastOda
+									Oda(OdaSira) = FirstOda + OdaSira
 								Next
 							End If
 						End If

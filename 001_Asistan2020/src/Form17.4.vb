@@ -226,7 +226,7 @@ Partial Class Form17
     End Sub
     ''' <summary>
     ''' The file is read as plain text lines in two sections. Lines before the first header are
-    ''' ignored because F17FIThw is 0. No transaction is used, so an exception partway through keeps
+    ''' ignored because F17FIBolum is 0. No transaction is used, so an exception partway through keeps
     ''' the rows inserted so far.
     ''' </summary>
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
@@ -234,7 +234,7 @@ Partial Class Form17
         Dim a2017Command As OleDb.OleDbCommand
 
         Dim F17FIOkuStr As String
-        Dim F17FIThw As Short
+        Dim F17FIBolum As Short
 
         Dim F17FIRowDat() As String
 
@@ -243,7 +243,7 @@ Partial Class Form17
             a2017Connection.Open()
             a2017Command = New OleDb.OleDbCommand("", a2017Connection)
 
-            F17FIThw = 0
+            F17FIBolum = 0
 
             FileOpen(1, "D:\Kimlik2017\Data\Kimlik2017SifirDataBase\IlIlce.zip", Microsoft.VisualBasic.OpenMode.Input)
 
@@ -264,17 +264,17 @@ Partial Class Form17
                         a2017Command.CommandText = "DELETE * FROM ilceler"
                         a2017Command.ExecuteNonQuery()
 
-                        F17FIThw = 1
+                        F17FIBolum = 1
                         F17FIRowDat = Nothing
 
                     ElseIf Strings.Left((F17FIOkuStr & Space(9)), 9) = "[İlceler]" Then
 
-                        F17FIThw = 2
+                        F17FIBolum = 2
                         F17FIRowDat = Nothing
 
                     Else
 
-                        If F17FIThw = 1 Then
+                        If F17FIBolum = 1 Then
 
                             ' A province line has the form code|name. The code goes through CShort, so
                             ' it must be numeric and within -32768..32767 or the import throws.
@@ -287,7 +287,7 @@ Partial Class Form17
                             a2017Command.Parameters.AddWithValue("@iladi", F17FIRowDat(1))
                             a2017Command.ExecuteNonQuery()
 
-                        ElseIf F17FIThw = 2 Then
+                        ElseIf F17FIBolum = 2 Then
 
                             ' A district line has province code first, then district code. For
                             ' example, 34|7|Name stores ilcekodu 7 and ilkodu 34.
