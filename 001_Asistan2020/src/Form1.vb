@@ -226,22 +226,22 @@ _X_:                        Next Fr0
                     ' There are three parameters per guest in slots 1–18, so at most six
                     ' room-mates are shown. Unused slots are filled with blanks so every declared
                     ' parameter has a value.
-                    For F1L_123 As Short = 1 To 16 Step 3
+                    For F1LIlkPrm As Short = 1 To 16 Step 3
                         If MisafirDR.Read() = True Then
                             ' RrOdaNo is reused as scratch text, so after this loop it no longer
                             ' holds the room number.
                             RrOdaNo = MisafirDR.Item("TCKimlikNo")
-                            ReportParams(F1L_123) = New ReportParameter("RptPrm_" & F1L_123.ToString, RrOdaNo)
+                            ReportParams(F1LIlkPrm) = New ReportParameter("RptPrm_" & F1LIlkPrm.ToString, RrOdaNo)
                             RrOdaNo = MisafirDR.Item("MusAdi") & " " & MisafirDR.Item("Soyadi")
-                            ReportParams(F1L_123 + 1) = New ReportParameter("RptPrm_" & (F1L_123 + 1).ToString, RrOdaNo)
+                            ReportParams(F1LIlkPrm + 1) = New ReportParameter("RptPrm_" & (F1LIlkPrm + 1).ToString, RrOdaNo)
                             RrOdaNo = MisafirDR.Item("DogumYeri") & " " & IIf(MisafirDR.Item("DogumTarihi") = Date.FromOADate(401769), "", MisafirDR.Item("DogumTarihi"))
-                            ReportParams(F1L_123 + 2) = New ReportParameter("RptPrm_" & (F1L_123 + 2).ToString, RrOdaNo)
+                            ReportParams(F1LIlkPrm + 2) = New ReportParameter("RptPrm_" & (F1LIlkPrm + 2).ToString, RrOdaNo)
                         Else
-                            ReportParams(F1L_123) = New ReportParameter("RptPrm_" & F1L_123.ToString, "")
-                            ReportParams(F1L_123 + 1) = New ReportParameter("RptPrm_" & (F1L_123 + 1).ToString, "")
-                            ReportParams(F1L_123 + 2) = New ReportParameter("RptPrm_" & (F1L_123 + 2).ToString, "")
+                            ReportParams(F1LIlkPrm) = New ReportParameter("RptPrm_" & F1LIlkPrm.ToString, "")
+                            ReportParams(F1LIlkPrm + 1) = New ReportParameter("RptPrm_" & (F1LIlkPrm + 1).ToString, "")
+                            ReportParams(F1LIlkPrm + 2) = New ReportParameter("RptPrm_" & (F1LIlkPrm + 2).ToString, "")
                         End If
-                    Next F1L_123
+                    Next F1LIlkPrm
                     MisafirDR.Close()
                 End Using
                 ' Slot 19 follows the 18 guest slots.
