@@ -245,7 +245,7 @@ _X_:                        Next Fr0
                     MisafirDR.Close()
                 End Using
                 ' Slot 19 follows the 18 guest slots.
-                ReportParams(12 + 7) = New ReportParameter("RptPrm_19", s_KonFormText)
+                ReportParams(19) = New ReportParameter("RptPrm_19", s_KonFormText)
             Case 13
                 Dim OncekiGuneKadarOleTop As Double = 0
                 Dim F1LRptOleDR As OleDb.OleDbDataReader
