@@ -53,14 +53,14 @@ Partial Friend Class Form15
             Dim F15LCmd As New OleDbCommand("", F15LConn)
             If F15GMod = 67 Then
                 F15LCmd.CommandText = "SELECT KimRecNo, OdaNo, MusAdi, Soyadi, GelisTarihi, AyrilisTarihi FROM kimlik WHERE Rezervasyon = 0 AND GelisTarihi <= ? AND AyrilisTarihi > ? ORDER BY OdaNo ASC, Soyadi ASC"
-                F15LCmd.Parameters.AddWithValue("?", CDbl(DtpBas.Value.Date.ToOADate))
-                F15LCmd.Parameters.AddWithValue("?", CDbl(DtpBas.Value.Date.ToOADate))
+                F15LCmd.Parameters.AddWithValue("?", DtpBas.Value.Date.ToOADate)
+                F15LCmd.Parameters.AddWithValue("?", DtpBas.Value.Date.ToOADate)
             Else
                 F15LCmd.CommandText = "SELECT KimRecNo, OdaNo, MusAdi, Soyadi, GelisTarihi, AyrilisTarihi FROM kimlik WHERE Rezervasyon = 0 AND ((GelisTarihi >= ? AND GelisTarihi < ?) OR (AyrilisTarihi >= ? AND AyrilisTarihi < ?)) ORDER BY OdaNo ASC, Soyadi ASC"
-                F15LCmd.Parameters.AddWithValue("?", CDbl(DtpBas.Value.Date.ToOADate))
-                F15LCmd.Parameters.AddWithValue("?", CDbl(DtpBit.Value.Date.AddDays(1).ToOADate))
-                F15LCmd.Parameters.AddWithValue("?", CDbl(DtpBas.Value.Date.ToOADate))
-                F15LCmd.Parameters.AddWithValue("?", CDbl(DtpBit.Value.Date.AddDays(1).ToOADate))
+                F15LCmd.Parameters.AddWithValue("?", DtpBas.Value.Date.ToOADate)
+                F15LCmd.Parameters.AddWithValue("?", DtpBit.Value.Date.AddDays(1).ToOADate)
+                F15LCmd.Parameters.AddWithValue("?", DtpBas.Value.Date.ToOADate)
+                F15LCmd.Parameters.AddWithValue("?", DtpBit.Value.Date.AddDays(1).ToOADate)
             End If
             F15LConn.Open()
             F15LKayOku = F15LCmd.ExecuteReader
