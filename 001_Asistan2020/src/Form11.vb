@@ -260,8 +260,7 @@ Hata1:
     Private Sub CmdSil_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSil.Click
         Dim ChkSil As Int16
         ChkSil = MsgBox("Silme işlemini onaylıyormusunuz ?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "Ekstra Harcama / Kısmi Ödeme Silme Onay")
-        ' 6 is the Yes answer.
-        If ChkSil = 6 Then
+        If ChkSil = MsgBoxResult.Yes Then
             F11FGirIptal(2)
             F11FGrRfrs()
             F11FEkrTmz()
