@@ -39,8 +39,7 @@ Partial Public Class Form12
 
 	Private Sub BtnSil_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnSil.Click
 		Dim F12YesNoVar As Short
-		' 4 + 48 + 256 gives Yes/No buttons, an exclamation icon and No as the default button.
-		F12YesNoVar = MsgBox(Trim(TxtTcKimNo.Text) & Chr(13) + Chr(10) + Chr(13) + Chr(10) & " TC Kimlik No. lu Müşteriye Ait Kayıt" + Chr(13) + Chr(10) & "SİLİNECEKTİR." + Chr(13) + Chr(10) + Chr(13) + Chr(10) & "Silme işlemini onaylıyormusunuz ?", 4 + 48 + 256, "İptal Onay")
+		F12YesNoVar = MsgBox(Trim(TxtTcKimNo.Text) & Chr(13) + Chr(10) + Chr(13) + Chr(10) & " TC Kimlik No. lu Müşteriye Ait Kayıt" + Chr(13) + Chr(10) & "SİLİNECEKTİR." + Chr(13) + Chr(10) + Chr(13) + Chr(10) & "Silme işlemini onaylıyormusunuz ?", MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation + MsgBoxStyle.DefaultButton2, "İptal Onay")
 		If F12YesNoVar = MsgBoxResult.Yes Then
 			F12FKlistGir(2)
 		End If
@@ -104,7 +103,7 @@ Partial Public Class Form12
 		Return
 F12LHata:
 		System.Windows.Forms.Cursor.Current = Cursors.Default
-		MsgBox("Bu İşlem Sırasında Bir Hata Oluştu", 0 + 0, "Error")
+		MsgBox("Bu İşlem Sırasında Bir Hata Oluştu", MsgBoxStyle.OkOnly, "Error")
 	End Sub
 
 	Private Sub F12FKlistEkrTmz()
