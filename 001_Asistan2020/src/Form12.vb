@@ -119,20 +119,20 @@ F12LHata:
 	End Sub
 
 	Private Sub F12FKlistGrRfrs()
-		Dim F12GKayOku As OleDbDataReader
+		Dim F12LKayOku As OleDbDataReader
 		System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
 		' Cleared first so a refresh does not duplicate rows.
 		GrdKaraListeVip.Rows.Clear()
 		Using F12X As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & GloAppPath & "\A2020A.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD")
-			Dim F12GCmd As New OleDbCommand(Chr(Q(W + 18)) & Chr(Q(W + 4)) & Chr(Q(W + 11)) & Chr(Q(W + 4)) & Chr(Q(W + 2)) & Chr(Q(W + 19)) & " * FROM karaliste WHERE KaraListeVip = " & F12GKlistVipSw & " ORDER BY Adi ASC, Soyadi ASC", F12X)
+			Dim F12LCmd As New OleDbCommand(Chr(Q(W + 18)) & Chr(Q(W + 4)) & Chr(Q(W + 11)) & Chr(Q(W + 4)) & Chr(Q(W + 2)) & Chr(Q(W + 19)) & " * FROM karaliste WHERE KaraListeVip = " & F12GKlistVipSw & " ORDER BY Adi ASC, Soyadi ASC", F12X)
 			F12X.Open()
-			F12GKayOku = F12GCmd.ExecuteReader
-			Do While F12GKayOku.Read
+			F12LKayOku = F12LCmd.ExecuteReader
+			Do While F12LKayOku.Read
 				' Values must follow the grid column order; index 4 is the hidden KaraListeId that
 				' the click and activate handlers read back.
-				GrdKaraListeVip.Rows.Add(F12GKayOku("TcKimlikNo"), F12GKayOku("Adi"), F12GKayOku("Soyadi"), F12GKayOku("Aciklama"), F12GKayOku("KaraListeId"))
+				GrdKaraListeVip.Rows.Add(F12LKayOku("TcKimlikNo"), F12LKayOku("Adi"), F12LKayOku("Soyadi"), F12LKayOku("Aciklama"), F12LKayOku("KaraListeId"))
 			Loop
-			F12GKayOku.Close()
+			F12LKayOku.Close()
 		End Using
 		GrdKaraListeVip.ClearSelection()
 		System.Windows.Forms.Cursor.Current = Cursors.Default
