@@ -39,8 +39,7 @@ Partial Public Class Form12
 
 	Private Sub BtnSil_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnSil.Click
 		Dim F12YesNoVar As Short
-		' 4 + 48 + 256 gives Yes/No buttons, an exclamation icon and No as the default button.
-		F12YesNoVar = MsgBox(Trim(TxtTcKimNo.Text) & Chr(13) + Chr(10) + Chr(13) + Chr(10) & " TC Kimlik No. lu Müşteriye Ait Kayıt" + Chr(13) + Chr(10) & "SİLİNECEKTİR." + Chr(13) + Chr(10) + Chr(13) + Chr(10) & "Silme işlemini onaylıyormusunuz ?", 4 + 48 + 256, "İptal Onay")
+		F12YesNoVar = MsgBox(Trim(TxtTcKimNo.Text) & Chr(13) + Chr(10) + Chr(13) + Chr(10) & " TC Kimlik No. lu Müşteriye Ait Kayıt" + Chr(13) + Chr(10) & "SİLİNECEKTİR." + Chr(13) + Chr(10) + Chr(13) + Chr(10) & "Silme işlemini onaylıyormusunuz ?", MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation + MsgBoxStyle.DefaultButton2, "İptal Onay")
 		If F12YesNoVar = MsgBoxResult.Yes Then
 			F12FKlistGir(2)
 		End If
@@ -104,7 +103,7 @@ Partial Public Class Form12
 		Return
 F12LHata:
 		System.Windows.Forms.Cursor.Current = Cursors.Default
-		MsgBox("Bu İşlem Sırasında Bir Hata Oluştu", 0 + 0, "Error")
+		MsgBox("Bu İşlem Sırasında Bir Hata Oluştu", MsgBoxStyle.OkOnly, "Error")
 	End Sub
 
 	Private Sub F12FKlistEkrTmz()
@@ -120,20 +119,20 @@ F12LHata:
 	End Sub
 
 	Private Sub F12FKlistGrRfrs()
-		Dim F12GKayOku As OleDbDataReader
+		Dim F12LKayOku As OleDbDataReader
 		System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
 		' Cleared first so a refresh does not duplicate rows.
 		GrdKaraListeVip.Rows.Clear()
 		Using F12X As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & GloAppPath & "\A2020A.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD")
-			Dim F12GCmd As New OleDbCommand(Chr(Q(W + 18)) & Chr(Q(W + 4)) & Chr(Q(W + 11)) & Chr(Q(W + 4)) & Chr(Q(W + 2)) & Chr(Q(W + 19)) & " * FROM karaliste WHERE KaraListeVip = " & F12GKlistVipSw & " ORDER BY Adi ASC, Soyadi ASC", F12X)
+			Dim F12LCmd As New OleDbCommand(Chr(Q(W + 18)) & Chr(Q(W + 4)) & Chr(Q(W + 11)) & Chr(Q(W + 4)) & Chr(Q(W + 2)) & Chr(Q(W + 19)) & " * FROM karaliste WHERE KaraListeVip = " & F12GKlistVipSw & " ORDER BY Adi ASC, Soyadi ASC", F12X)
 			F12X.Open()
-			F12GKayOku = F12GCmd.ExecuteReader
-			Do While F12GKayOku.Read
+			F12LKayOku = F12LCmd.ExecuteReader
+			Do While F12LKayOku.Read
 				' Values must follow the grid column order; index 4 is the hidden KaraListeId that
 				' the click and activate handlers read back.
-				GrdKaraListeVip.Rows.Add(F12GKayOku("TcKimlikNo"), F12GKayOku("Adi"), F12GKayOku("Soyadi"), F12GKayOku("Aciklama"), F12GKayOku("KaraListeId"))
+				GrdKaraListeVip.Rows.Add(F12LKayOku("TcKimlikNo"), F12LKayOku("Adi"), F12LKayOku("Soyadi"), F12LKayOku("Aciklama"), F12LKayOku("KaraListeId"))
 			Loop
-			F12GKayOku.Close()
+			F12LKayOku.Close()
 		End Using
 		GrdKaraListeVip.ClearSelection()
 		System.Windows.Forms.Cursor.Current = Cursors.Default
