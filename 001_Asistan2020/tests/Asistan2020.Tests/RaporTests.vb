@@ -5,7 +5,7 @@ Imports System.Reflection
 Imports HarmonyLib
 
 ''' <summary>
-''' Reports (issue 7): each report item of MDIForm1 opens Form1 with the rows of the data made
+''' Reports: each report item of MDIForm1 opens Form1 with the rows of the data made
 ''' here; Form10's filters, the phone calls the exchange sends, the folio's room charges, the
 ''' accommodation certificate's room-mates and the occupancy limit.
 ''' </summary>

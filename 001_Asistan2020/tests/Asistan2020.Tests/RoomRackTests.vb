@@ -1,4 +1,4 @@
-''' <summary>Issue 6: the Room Rack (Form2) and its hand-offs, the phone directory (Form3).</summary>
+''' <summary>The Room Rack (Form2) and its hand-offs, the phone directory (Form3).</summary>
 Public Class RoomRackTests
 
     Private Shared ReadOnly Bugun As Date = Date.Today

@@ -6,7 +6,7 @@ Imports System.Net.Sockets
 Imports System.Reflection
 
 ''' <summary>
-''' The first commit's own screens: world clocks (Form5), notes (Form6), extra spending (Form11),
+''' The remaining screens: world clocks (Form5), notes (Form6), extra spending (Form11),
 ''' black and VIP lists (Form12), phone monitor (Form19), invoice (Form23) and its layout (FatForm).
 ''' </summary>
 Public Class ScreensTests
