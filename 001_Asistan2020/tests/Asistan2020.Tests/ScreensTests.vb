@@ -38,14 +38,14 @@ Public Class ScreensTests
         Return New DataGridViewCellMouseEventArgs(0, Satir, 0, 0, New MouseEventArgs(Tus, 1, 0, 0, 0))
     End Function
 
-    ''' <summary>Runs Is1 on the next visible form Kosul accepts (a dialog with no type of its own).</summary>
-    Private Shared Sub Yanitla(ByVal Kosul As Func(Of Form, Boolean), ByVal Is1 As Action(Of Form))
+    ''' <summary>Runs Islem on the next visible form Kosul accepts (a dialog with no type of its own).</summary>
+    Private Shared Sub Yanitla(ByVal Kosul As Func(Of Form, Boolean), ByVal Islem As Action(Of Form))
         Dim T As New Timer With {.Interval = 50}
         AddHandler T.Tick, Sub()
                                Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso Kosul(x))
                                If f Is Nothing Then Return
                                T.Dispose()
-                               Is1(f)
+                               Islem(f)
                            End Sub
         T.Start()
     End Sub
@@ -312,8 +312,8 @@ Public Class ScreensTests
                    Ana().PhoneMonitor.PerformClick()
                    Dim f = Forms.Form19
                    Assert.Equal("Telefon Görüşmeleri Monitör (On Line)", f.Text)
-                   Dim Is1 As New List(Of Integer)
-                   AddHandler f.TextBox1.TextChanged, Sub() Is1.Add(Threading.Thread.CurrentThread.ManagedThreadId)
+                   Dim Yazanlar As New List(Of Integer)
+                   AddHandler f.TextBox1.TextChanged, Sub() Yazanlar.Add(Threading.Thread.CurrentThread.ManagedThreadId)
                    Dim Satirlar = "05.03.2021 14:07 101 02125551234 95" & vbCrLf & "05.03.2021 14:09 102 05321112233 30" & vbCrLf
                    Dim Bekle = Sub(Kosul As Func(Of Boolean))
                                    Dim Son = Date.Now.AddSeconds(10)
@@ -327,7 +327,7 @@ Public Class ScreensTests
                        Bekle(Function() f.TextBox1.Text = Satirlar)
                        Assert.Equal(Satirlar, f.TextBox1.Text)
                        ' Set on the form's own thread only.
-                       Assert.Equal({Threading.Thread.CurrentThread.ManagedThreadId}, Is1.Distinct())
+                       Assert.Equal({Threading.Thread.CurrentThread.ManagedThreadId}, Yazanlar.Distinct())
                    End Using
                    ' The exchange closing the link leaves it off line.
                    Bekle(Function() f.Text.EndsWith("(Off Line)"))
@@ -386,10 +386,10 @@ Public Class ScreensTests
         Return Ciz(f.FatPrtDoc)
     End Function
 
-    ''' <summary>Opens the layout designer from the menu and runs Is1 on it (before it is closed).</summary>
-    Private Shared Sub Dizayn(ByVal Is1 As Action(Of FatForm), Optional ByVal Kaydet As Boolean = True)
+    ''' <summary>Opens the layout designer from the menu and runs Islem on it (before it is closed).</summary>
+    Private Shared Sub Dizayn(ByVal Islem As Action(Of FatForm), Optional ByVal Kaydet As Boolean = True)
         Answer(Of FatForm)(Sub(ff)
-                               Is1(ff)
+                               Islem(ff)
                                If Not Kaydet Then MsgAnswers.Enqueue(MsgBoxResult.No)
                                ff.BtnExt.PerformClick()
                            End Sub)
