@@ -36,7 +36,7 @@ Public Class ImportTests
         Ui(Sub()
                Dim Data = NewData()
                s_DbBackDiz = Path.Combine(Data, "Yedek") & "\"
-               Dim Eski = EskiDb(Path.Combine(Data, "Yedek"))
+               EskiDb(Path.Combine(Data, "Yedek"))
                ' A guest of the current database that the earlier one also holds stays one row.
                Scalar("INSERT INTO kimlik (TCKimlikNo, MusAdi, Soyadi, OdaNo, GelisTarihi, AyrilisTarihi) VALUES ('11111111110', 'Ali', 'Eski', '101', ?, ?)", #3/1/2024#, #3/4/2024#)
                Dim Satir As Integer, Ana = Form15Tests.YeniAna()
