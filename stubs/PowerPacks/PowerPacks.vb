@@ -1,7 +1,5 @@
 ' Stand-in for Microsoft.VisualBasic.PowerPacks (not on this machine): the line shapes the
 ' forms' designers declare, drawn by their ShapeContainer.
-Imports System.Drawing
-Imports System.Windows.Forms
 
 Namespace Global.Microsoft.VisualBasic.PowerPacks
 

@@ -5,7 +5,6 @@
 Imports System.IO
 Imports System.Text
 Imports System.Text.RegularExpressions
-Imports System.Windows.Forms
 Imports System.Xml.Linq
 
 Namespace Global.Microsoft.Reporting.WinForms
