@@ -241,7 +241,7 @@ Public Class ScreensTests
                              Return Not e.Handled
                          End Function
                f.TxtTutar.Text = "12"
-               Assert.Equal({True, True, True, False, False, False}, {Tus("5"c), Tus("."c), Tus(ChrW(8)), Tus("a"c), Tus("-"c), Tus(","c)})
+               Assert.Equal({True, True, True, False, False, False}, {Tus("5"c), Tus("."c), Tus(ControlChars.Back), Tus("a"c), Tus("-"c), Tus(","c)})
                f.TxtTutar.Text = "12.5"
                Assert.False(Tus("."c))
                f.TxtTutar.Text = "1234.5"
