@@ -2,7 +2,7 @@ using static KbsOtomasyon.Tests.Ortam;
 
 namespace KbsOtomasyon.Tests;
 
-/// <summary>Issue 12: KBS'ye gönderim (stand-in sunucuya), oda mutabakatı, oturum ve lisans engeli, duyuru.</summary>
+/// <summary>KBS'ye gönderim (stand-in sunucuya), oda mutabakatı, oturum ve lisans engeli, duyuru.</summary>
 public class KbsGonderimTests
 {
     private const string MernisTc = "10000000146"; // stand-in'in kişiler dosyasında

@@ -3,7 +3,7 @@ using static KbsOtomasyon.Tests.Ortam;
 
 namespace KbsOtomasyon.Tests;
 
-/// <summary>Issue 11: veritabanı bağlantısı, listeler, işaretleme, manuel işaretleme, düzenleme, fatura verileri.</summary>
+/// <summary>Veritabanı bağlantısı, listeler, işaretleme, manuel işaretleme, düzenleme, fatura verileri.</summary>
 public class ListelerVeKayitTests
 {
     private const string GecerliTc = "10000000146";
