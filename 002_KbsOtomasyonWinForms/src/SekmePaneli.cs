@@ -542,10 +542,10 @@ public class SekmePaneli : Panel
             else cikisSayisi++;
             // Belge no: T.C. boşsa kimlik seri no gösterilir.
             // Konaklayanlarda hiçbir satır önceden işaretlenmez.
-            bool router = _mod != PanelModu.Konaklayanlar && !gecmis && !eksik && !kimlikhatali;
+            bool isaretli = _mod != PanelModu.Konaklayanlar && !gecmis && !eksik && !kimlikhatali;
             var degerler = new List<object>
             {
-                router,   // uyarısız kayıtlar işaretli gelir
+                isaretli,   // uyarısız kayıtlar işaretli gelir
                 k.OdaNo ?? "",
                 k.KimRecNo,
                 k.MusAdi ?? "",
