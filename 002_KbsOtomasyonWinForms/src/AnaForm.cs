@@ -58,9 +58,8 @@ public class AnaForm : Form
         sekme2.Controls.Add(Konaklayanlar);
         Sekmeler.TabPages.Add(sekme1);
         Sekmeler.TabPages.Add(sekme2);
-        foreach (var p in new[] { Gonderilecekler, Konaklayanlar })
+        foreach (var panel in new[] { Gonderilecekler, Konaklayanlar })
         {
-            var panel = p;
             panel.SayimDegisti += m => { if (AktifPanel == panel) LblSayim.Text = m; };
         }
         Sekmeler.SelectedIndexChanged += (_, _) => LblSayim.Text = AktifPanel.SayimMetni();
