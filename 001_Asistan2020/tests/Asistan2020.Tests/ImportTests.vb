@@ -81,7 +81,7 @@ Public Class ImportTests
                Const Anahtar = "HKEY_LOCAL_MACHINE\SOFTWARE\Zalvevex Asistan On Buro"
                My.Computer.Registry.SetValue(Anahtar, "Guncel Database Dosyasi", Eski)
                s_DbImpSw = 0 : s_MusKodu = ""
-               ' Stands where activation succeeded: the licensed program hides the item (MDIForm1.3.vb:145).
+               ' Stands where activation succeeded: the licensed program hides the item (MDIForm1.Load.vb:145).
                Dim Ana = Form15Tests.YeniAna()
                Ana.MnuRegist.Visible = False
                Answer(Of Form7)(Sub(f) f.Close())

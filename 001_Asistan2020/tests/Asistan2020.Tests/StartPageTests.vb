@@ -3,7 +3,7 @@ Imports System.Reflection
 Public Class StartPageTests
 
     ' "Hakkında" on the main window of an unlicensed program (its start-up leaves MnuRegist
-    ' shown, MDIForm1.3.vb:145): Form4 shows 00000.mht from the program's folder and, once
+    ' shown, MDIForm1.Load.vb:145): Form4 shows 00000.mht from the program's folder and, once
     ' activated, blanks the licence cell (Form4.vb:10-38).
     <Fact>
     Public Sub AboutShowsStartPageWithLicenceCellBlanked()
